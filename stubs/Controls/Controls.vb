@@ -1,0 +1,131 @@
+' Stand-in for the host ERP's screen controls: plain Windows Forms controls that carry the
+' binding strings of the designers (FieldName, Level, PV, Default, ...) and raise the host's
+' events. The kernel (Bindings.vb) binds them to buffers and runs their checks.
+Imports System.ComponentModel
+Imports System.Windows.Forms
+Imports Solomon.Kernel
+
+Namespace Microsoft.Dynamics.SL.Controls
+
+    Public Enum TextFieldClassConstants
+        GroupBox = 3
+    End Enum
+
+    Public Delegate Sub ChkEventHandler(ByRef ChkStrg As String, ByRef RetVal As Short)
+    Public Delegate Sub LineChkEventHandler(ByRef Action As Short, ByRef MaintFlg As Short, ByRef RetVal As Short)
+    Public Delegate Sub LineGotFocusEventHandler(ByRef MaintFlg As Short, ByRef RetVal As Short)
+    Public Delegate Sub UpdateEventHandler(ByVal Level As Short, ByVal InsertFlg As Short, ByVal LevelsDone As Short, ByVal LevelsLeft As Short, ByRef RetVal As Short)
+    Public Delegate Sub NewLevelEventHandler(ByVal Level As Short, ByRef RetVal As Short)
+
+    Public Class DSLMaskedText
+        Inherits TextBox
+        Implements IDSLField
+        Public Event ChkEvent As ChkEventHandler
+        Public Property FieldName As String = "" Implements IDSLField.FieldName
+        Public Property Level As String = "" Implements IDSLField.Level
+        Public Property PV As String = "" Implements IDSLField.PV
+        Public Property [Default] As String = "" Implements IDSLField.Default
+        Public Property Blankerr As Boolean Implements IDSLField.Blankerr
+        Public Property Heading As String = ""
+        Public Property DBNav As String = ""
+        Public Property FieldClass As TextFieldClassConstants
+        Public Property Mask As String
+            Get
+                Return MaskText
+            End Get
+            Set(value As String)
+                MaskText = value
+                If value IsNot Nothing AndAlso value.StartsWith("U") Then CharacterCasing = CharacterCasing.Upper
+            End Set
+        End Property
+        Private MaskText As String = ""
+        Public Shadows Property TextLength As Integer
+            Get
+                Return MaxLength
+            End Get
+            Set(value As Integer)
+                MaxLength = value
+            End Set
+        End Property
+        Public Property Value As String Implements IDSLField.Value
+            Get
+                Return Text
+            End Get
+            Set(v As String)
+                Text = v
+            End Set
+        End Property
+        Public Sub RaiseChk(ByRef chk As String, ByRef ret As Short) Implements IDSLField.RaiseChk
+            RaiseEvent ChkEvent(chk, ret)
+        End Sub
+    End Class
+
+    Public Class DSLCombo
+        Inherits ComboBox
+        Implements IDSLField
+        Public Event ChkEvent As ChkEventHandler
+        Public Property FieldName As String = "" Implements IDSLField.FieldName
+        Public Property Level As String = "" Implements IDSLField.Level
+        Public Property PV As String = "" Implements IDSLField.PV
+        Public Property [Default] As String = "" Implements IDSLField.Default
+        Public Property Blankerr As Boolean Implements IDSLField.Blankerr
+        Public Property Heading As String = ""
+        Private ReadOnly Codes As New List(Of String)
+
+        Public Sub New()
+            DropDownStyle = ComboBoxStyle.DropDownList
+        End Sub
+
+        ''' <summary>"code;text,code;text": the list shows the texts, the field holds the codes.</summary>
+        Public Property List As String
+            Get
+                Return String.Join(",", Codes.Select(Function(c, i) c & ";" & Items(i).ToString))
+            End Get
+            Set(value As String)
+                Items.Clear()
+                Codes.Clear()
+                For Each entry As String In value.Split(","c)
+                    Dim p As String() = entry.Split(";"c)
+                    Codes.Add(p(0).Trim)
+                    Items.Add(If(p.Length > 1, p(1).Trim, p(0).Trim))
+                Next
+            End Set
+        End Property
+        Public Property Value As String Implements IDSLField.Value
+            Get
+                Return If(SelectedIndex < 0, "", Codes(SelectedIndex))
+            End Get
+            Set(v As String)
+                SelectedIndex = Codes.IndexOf(v.Trim)
+            End Set
+        End Property
+        Public Sub RaiseChk(ByRef chk As String, ByRef ret As Short) Implements IDSLField.RaiseChk
+            RaiseEvent ChkEvent(chk, ret)
+        End Sub
+    End Class
+
+    Public Class DSLUpdate
+        Inherits PictureBox
+        Public Event UpdateEvent As UpdateEventHandler
+        Public Event NewLevelEvent As NewLevelEventHandler
+        Public Property Levels As String = ""
+        Public Property Customizable As Boolean
+        ''' <summary>The toolbar that the kernel puts on the form: New, Save, Delete, Cancel, First, Previous, Next, Last.</summary>
+        Public Property Toolbar As ToolStrip
+
+        Public Sub New()
+            Bindings.Updates.Add(Me)
+        End Sub
+        Public Function RaiseUpdate(level As Short, insertFlg As Short, done As Short, left As Short) As Short
+            Dim ret As Short = 0
+            RaiseEvent UpdateEvent(level, insertFlg, done, left, ret)
+            Return ret
+        End Function
+        Public Function RaiseNewLevel(level As Short) As Short
+            Dim ret As Short = 0
+            RaiseEvent NewLevelEvent(level, ret)
+            Return ret
+        End Function
+    End Class
+
+End Namespace

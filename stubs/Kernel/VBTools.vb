@@ -1,0 +1,244 @@
+' Stand-in for the host ERP's kernel: the calls, globals and constants that the screens use.
+' It does the host's work plainly: session from settings, data through PostgreSQL (Db.vb),
+' screen binding and the toolbar (Bindings.vb), modal messages and the start of other screens.
+Imports System.Windows.Forms
+
+Namespace Solomon.Kernel
+
+    ''' <summary>The signed-in session.</summary>
+    Public Class PES
+        Public UserId As String = If(Environment.GetEnvironmentVariable("SL_USER"), "SYSADMIN")
+        Public CpnyID As String = If(Environment.GetEnvironmentVariable("SL_CPNYID"), "0010")
+        ''' <summary>The host's own database name; it is not a setting.</summary>
+        Public DBName As String = "COLLECTIONS"
+        Public ScrnNbr As String = IO.Path.GetFileNameWithoutExtension(Reflection.Assembly.GetEntryAssembly()?.Location)
+        Public Today As Integer = CInt(Date.Today.ToString("yyyyMMdd"))
+    End Class
+
+    Public Module VBTools
+
+        Public bpes As New PES
+        Public serr1, serr2, serr3, serr6 As Short
+        Public c1 As Short = 101, c2 As Short = 102, c12 As Short = 112
+        Public ReadOnly PNULL As Object = Nothing
+        Public ReadOnly CNULL As Object = Nothing
+        Public Const NULLDATE As Integer = 19000101
+        Public ReadOnly PRMSEP As String = ChrW(9)
+        Public Const NOTFOUND As Short = 9
+        Public Const FETCH_EOF As Short = 9
+        Public Const MB_OK As Integer = 0
+        Public Const MB_ICONEXCLAMATION As Integer = 48
+
+        Private LastResponse As Short
+        Private ReadOnly Parms As New Queue(Of String)
+        Private ReadOnly ParmValues As New List(Of String)
+
+        '---- screen life cycle
+
+        ''' <summary>Starts a screen: clears the kernel's state and takes the parameters it was started with.</summary>
+        Public Sub ApplInit()
+            Db.Reset()
+            Bindings.Reset()
+            Parms.Clear()
+            Dim p As String = Environment.GetEnvironmentVariable("SL_PARMS")
+            If p <> "" Then Array.ForEach(p.Split(PRMSEP(0)), AddressOf Parms.Enqueue)
+            Environment.SetEnvironmentVariable("SL_PARMS", Nothing)
+        End Sub
+
+        Public Sub ScreenInit()
+            Bindings.Init()
+        End Sub
+
+        Public Sub ScreenExit(a As String, b As String)
+            Db.Reset()
+        End Sub
+
+        Public Function IS_AppServer() As Integer
+            Return 0
+        End Function
+
+        Public Function SendMessage_to_SWim(hWnd As IntPtr, msg As Integer, wParam As Integer, lParam As Integer) As Integer
+            Return 0
+        End Function
+
+        '---- buffers, cursors, SQL
+
+        Public Sub SetAddr(level As Short, bufName As String, bBuf As SolomonDataObject, nBuf As SolomonDataObject)
+            Bindings.Buffers(bufName) = New Bindings.Buffer With {.Level = level, .B = bBuf, .N = nBuf}
+        End Sub
+
+        Public Sub SqlCursorEx(ByRef cursor As Short, flags As Integer, cursorName As String, readTables As String, writeTables As String)
+            cursor = Db.OpenCursor(flags, writeTables)
+        End Sub
+
+        Public Sub SqlCursor(ByRef cursor As Short, flags As Integer)
+            cursor = Db.OpenCursor(flags, "")
+        End Sub
+
+        Public Sub SqlFree(cursor As Short)
+            Db.Cursor(cursor).Rows.Clear()
+        End Sub
+
+        ''' <summary>Runs a statement on the cursor and keeps its rows; the first SFetch1 gives the first.</summary>
+        Public Sub sql(ByRef cursor As Short, sqlText As String)
+            Dim c As SqlCursorInfo = Db.Cursor(cursor)
+            c.Rows = Db.Rows(sqlText)
+            c.Pos = -1
+        End Sub
+
+        Public Function SqlFetch1(ByRef cursor As Short, sqlText As String, buf As SolomonDataObject) As Short
+            sql(cursor, sqlText)
+            Return SFetch1(cursor, buf)
+        End Function
+
+        Public Function SFetch1(ByRef cursor As Short, buf As SolomonDataObject) As Short
+            Dim c As SqlCursorInfo = Db.Cursor(cursor)
+            If c.Pos + 1 >= c.Rows.Count Then Return 9
+            c.Pos += 1
+            buf.FillFrom(c.Rows(c.Pos))
+            Return 0
+        End Function
+
+        Public Function SGroupFetch1(ByRef cursor As Short, buf As SolomonDataObject) As Short
+            Return SFetch1(cursor, buf)
+        End Function
+
+        Public Sub SInsert1(ByRef cursor As Short, table As String, buf As SolomonDataObject)
+            Db.WriteRow(table, buf, "I")
+        End Sub
+
+        Public Sub SUpdate1(ByRef cursor As Short, table As String, buf As SolomonDataObject)
+            Db.WriteRow(table, buf, "U")
+        End Sub
+
+        Public Sub TranBeg(abort As Boolean)
+            Db.BeginTran()
+        End Sub
+
+        Public Sub TranEnd()
+            Db.EndTran(True)
+        End Sub
+
+        ''' <summary>Fetches the record that the control's PV names, with chkStrg as its key.</summary>
+        Public Function PVChkFetch1(ctrl As Control, ByRef cursor As Short, chkStrg As String, buf As SolomonDataObject) As Short
+            Return Bindings.NavFetch(DirectCast(ctrl, IDSLField).PV, chkStrg, buf)
+        End Function
+
+        ''' <summary>A quoted SQL literal, closed by a space so that several can follow a procedure name.</summary>
+        Public Function SParm(value As String) As String
+            Return "'" & RTrim(value).Replace("'", "''") & "' "
+        End Function
+
+        Public Function DParm(d As Integer) As String
+            Return "'" & d & "' "
+        End Function
+
+        '---- dates: an Integer date is yyyymmdd
+
+        Public Sub GetSysDate(ByRef d As Integer)
+            d = CInt(Date.Today.ToString("yyyyMMdd"))
+        End Sub
+
+        Public Function DateToStr(d As Integer) As String
+            If d <= NULLDATE Then Return ""
+            Return (d \ 100 Mod 100).ToString("00") & (d Mod 100).ToString("00") & (d \ 10000).ToString("0000")
+        End Function
+
+        Public Sub DatePlusDays(d As Integer, days As Integer, ByRef result As Integer)
+            result = CInt(Date.ParseExact(d.ToString, "yyyyMMdd", Nothing).AddDays(days).ToString("yyyyMMdd"))
+        End Sub
+
+        '---- fields and levels
+
+        Public Sub DispField(ctrl As Control)
+            Bindings.Show(DirectCast(ctrl, IDSLField))
+        End Sub
+
+        Public Sub DispFields(form As Form, firstCtrl As Control, lastCtrl As Control)
+            For Each f As IDSLField In Bindings.Range(form, firstCtrl, lastCtrl)
+                Bindings.Show(f)
+            Next
+        End Sub
+
+        ''' <summary>Runs the checks of a range of fields with their buffer values, as if typed.</summary>
+        Public Function CallChks(form As Form, firstCtrl As Control, lastCtrl As Control, a As Short, b As Short) As Short
+            For Each f As IDSLField In Bindings.Range(form, firstCtrl, lastCtrl)
+                If Not Bindings.Check(f, Bindings.Text(f)) Then Return 1
+            Next
+            Return 0
+        End Function
+
+        Public Sub SetDefaults(form As Form, firstCtrl As Control, lastCtrl As Control)
+            For Each f As IDSLField In Bindings.Range(form, firstCtrl, lastCtrl)
+                Bindings.ApplyDefault(f)
+                Bindings.Show(f)
+            Next
+        End Sub
+
+        Public Function TestLevelChg(level As Short) As Short
+            Return Bindings.Status(level)
+        End Function
+
+        Public Sub SetLevelChg(level As Short, status As Short)
+            Bindings.Status(level) = status
+        End Sub
+
+        Public Sub SetButton(mask As Short, level As Short, onOff As Short)
+            Bindings.SetButton(mask, level, onOff <> 0)
+        End Sub
+
+        Public Sub ApplSetFocus(ctrl As Control)
+            ctrl.Focus()
+        End Sub
+
+        '---- messages
+
+        ''' <summary>A modal message box with MsgBox-style flags; MessResponse gives the button pressed.</summary>
+        Public Function MessBox(text As String, flags As Integer, title As String) As Short
+            LastResponse = CShort(MsgBox(text, CType(flags, MsgBoxStyle), title))
+            Return LastResponse
+        End Function
+
+        Public Function MessResponse() As Short
+            Return LastResponse
+        End Function
+
+        Public Sub SetStatusBarText(text As String, s2 As String)
+            Bindings.StatusText(text)
+        End Sub
+
+        '---- other screens
+
+        ''' <summary>The parameters this screen was started with, one per call, in order; "" when none is left.</summary>
+        Public Function ApplGetParms() As String
+            Return If(Parms.Count > 0, Parms.Dequeue(), "")
+        End Function
+
+        Public Sub ApplSetParmValue(section As String, key As String, value As String)
+            ParmValues.Add(section & " " & key & "=" & value)
+        End Sub
+
+        Public Sub CallApplic(program As String, parms As String)
+            Bindings.StartScreen(program, parms, ParmValues, False)
+            ParmValues.Clear()
+        End Sub
+
+        Public Sub CallApplicWait(program As String, parms As String)
+            Bindings.StartScreen(program, parms, ParmValues, True)
+            ParmValues.Clear()
+        End Sub
+
+    End Module
+
+    Public Class Configuration
+        Public Shared Sub ApplicationStart()
+        End Sub
+    End Class
+
+    Public Class UnhandledExceptionHandler
+        Public Shared Sub OnUnhandledException(sender As Object, ex As Exception)
+            MessBox(ex.ToString, 16, "Error")
+        End Sub
+    End Class
+
+End Namespace

@@ -1,0 +1,147 @@
+Imports System.Threading
+Imports Npgsql
+Imports Xunit
+
+''' <summary>
+''' Drives the screens as a user does: every form lives on one UI thread with its own message
+''' loop; the test thread types, leaves fields, presses toolbar buttons and answers message boxes.
+''' </summary>
+Public Module Ui
+
+    Private Pump As Control
+
+    Private Sub Start()
+        If Pump IsNot Nothing Then Return
+        Dim ready As New ManualResetEvent(False)
+        Dim t As New Thread(Sub()
+                                Pump = New Control()
+                                Pump.CreateControl()
+                                ready.Set()
+                                Application.Run()
+                            End Sub) With {.IsBackground = True}
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        ready.WaitOne()
+    End Sub
+
+    Public Function Run(Of T)(f As Func(Of T)) As T
+        Start()
+        Return DirectCast(Pump.Invoke(f), T)
+    End Function
+
+    Public Sub Run(a As Action)
+        Start()
+        Pump.Invoke(a)
+    End Sub
+
+    ''' <summary>Starts an action that may open a message box, without waiting for it.</summary>
+    Public Sub Post(a As Action)
+        Start()
+        Pump.BeginInvoke(a)
+    End Sub
+
+    ''' <summary>Waits until what was posted has run, or has opened a message box.</summary>
+    Public Sub Settle()
+        Thread.Sleep(50)
+        Run(Sub() Application.DoEvents())
+    End Sub
+
+    ''' <summary>The modal message box that is open, or Nothing.</summary>
+    Public Function OpenMessage() As Form
+        Settle()
+        Return Run(Function() Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal))
+    End Function
+
+    ''' <summary>Waits for a message box, presses its button and returns its text.</summary>
+    Public Function Answer(button As String) As String
+        Dim box As Form = Nothing
+        For i As Integer = 1 To 200
+            box = OpenMessage()
+            If box IsNot Nothing Then Exit For
+        Next
+        Assert.NotNull(box)
+        Return Run(Function()
+                       Dim text As String = CStr(box.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(box))
+                       box.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
+                       Return text
+                   End Function)
+    End Function
+
+    ''' <summary>Opens a screen's Form1 as the program does, with its start parameters, and answers the nag.</summary>
+    Public Function Open(Of F As {Form, New})(Optional parms As String = Nothing) As F
+        Environment.SetEnvironmentVariable("SL_PARMS", parms)
+        Dim form As F = Run(Function() New F())
+        Post(Sub() form.Show())
+        Assert.Contains("has not been registered", Answer("OK"))
+        Settle()
+        Return form
+    End Function
+
+    Public Sub Close(form As Form)
+        Run(Sub() form.Close())
+    End Sub
+
+    Public Function Field(form As Form, name As String) As Control
+        Return Run(Function() form.Controls.Find(name, True)(0))
+    End Function
+
+    ''' <summary>Types into a field and leaves it; a message box that this opens stays open.</summary>
+    Public Sub Type(form As Form, name As String, text As String)
+        Dim c As Control = Field(form, name)
+        Run(Sub()
+                form.Activate()
+                c.Focus()
+                If TypeOf c Is ComboBox Then
+                    Dim combo As ComboBox = DirectCast(c, ComboBox)
+                    combo.SelectedIndex = combo.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString = text)
+                Else
+                    c.Text = text
+                End If
+            End Sub)
+        Post(Sub() form.SelectNextControl(c, True, True, True, True))
+        Settle()
+    End Sub
+
+    Public Function Value(form As Form, name As String) As String
+        Dim c As Control = Field(form, name)
+        Return Run(Function() c.Text)
+    End Function
+
+    ''' <summary>Presses a button of the screen's toolbar.</summary>
+    Public Sub Press(form As Form, button As String)
+        Post(Sub() form.Controls.OfType(Of ToolStrip).First(Function(t) t.Name = "Toolbar").Items(button).PerformClick())
+        Settle()
+    End Sub
+
+    Public Sub Click(form As Form, name As String)
+        Dim c As Control = Field(form, name)
+        Post(Sub() DirectCast(c, Button).PerformClick())
+        Settle()
+    End Sub
+
+    '---- the database
+
+    Public Function Rows(sql As String, ParamArray args As Object()) As List(Of Object())
+        Using conn As New NpgsqlConnection(Environment.GetEnvironmentVariable("SL_DB")), cmd As New NpgsqlCommand(sql, conn)
+            conn.Open()
+            For i As Integer = 0 To args.Length - 1
+                cmd.Parameters.AddWithValue("p" & i, args(i))
+            Next
+            Dim list As New List(Of Object())
+            Using r As NpgsqlDataReader = cmd.ExecuteReader()
+                While r.Read()
+                    Dim row(r.FieldCount - 1) As Object
+                    r.GetValues(row)
+                    list.Add(row)
+                End While
+            End Using
+            Return list
+        End Using
+    End Function
+
+    Public Function Scalar(sql As String, ParamArray args As Object()) As Object
+        Dim list As List(Of Object()) = Rows(sql, args)
+        Return If(list.Count = 0, Nothing, list(0)(0))
+    End Function
+
+End Module

@@ -119,6 +119,11 @@ Public Module Ui
         Settle()
     End Sub
 
+    ''' <summary>The host's install folder, from its registry value.</summary>
+    Public Function HostFolder() As String
+        Return CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\Microsoft\DynamicsSL").GetValue("ParentDirectory"))
+    End Function
+
     '---- the database
 
     Public Function Rows(sql As String, ParamArray args As Object()) As List(Of Object())

@@ -153,7 +153,7 @@ Public Class PDFfileCreator
         s = String.Format("select * from rptformat where reportnbr = '{0}' and formatname = '{1}'", kSCREENIDFORARSTATEMENTS, kDEFAULTFORMATNAMEFOREMAILSTATEMENTS)
 
         bRptFormat.CopyClass(nRptFormat)
-        SqlFetch1(CSR_RPTFORMAT, s, bRptFormat)
+        serr1 = SqlFetch1(CSR_RPTFORMAT, s, bRptFormat)
         With bRptFormat
             ' Any serr1 other than 9 counts as a fetched row; the fallback query runs only on 9.
             If serr1 <> 9 Then
@@ -164,7 +164,7 @@ Public Class PDFfileCreator
                 'Fall back to the first format stored for the screen.
                 s = String.Format("select * from rptformat where reportnbr = '{0}' order by displayindex asc ", kSCREENIDFORARSTATEMENTS)
                 bRptFormat.CopyClass(nRptFormat)
-                SqlFetch1(CSR_RPTFORMAT, s, bRptFormat)
+                serr1 = SqlFetch1(CSR_RPTFORMAT, s, bRptFormat)
                 With bRptFormat
                     If serr1 <> 9 Then
                         stmtFormatID = .FormatName.Trim()
@@ -218,7 +218,7 @@ Public Class PDFfileCreator
 
 
         bRptFormat.CopyClass(nRptFormat)
-        SqlFetch1(CSR_RPTFORMAT, s, bRptFormat)
+        serr1 = SqlFetch1(CSR_RPTFORMAT, s, bRptFormat)
         With bRptFormat
             If serr1 <> 9 Then
                 'We found it store the filename
@@ -227,7 +227,7 @@ Public Class PDFfileCreator
                 'Fall back to the first format stored for the screen.
                 s = String.Format("select * from rptformat where reportnbr = '{0}' order by displayindex asc ", kSCREENIDFORARSTATEMENTS)
                 bRptFormat.CopyClass(nRptFormat)
-                SqlFetch1(CSR_RPTFORMAT, s, bRptFormat)
+                serr1 = SqlFetch1(CSR_RPTFORMAT, s, bRptFormat)
                 With bRptFormat
                     If serr1 <> 9 Then
                         screenCRfilename = .FileName.Trim()

@@ -23,4 +23,35 @@ Public Class SetupTests
         Close(form)
     End Sub
 
+    <Fact>
+    Public Sub RefusesAnInactiveDefaultAction()
+        Dim form As XC14700.Form1 = Open(Of XC14700.Form1)()
+        Type(form, "cDefAddAction", "OLDCALL")
+        Assert.Contains("OLDCALL", Answer("OK"))
+        Run(Sub() form.cDefAddAction.Text = "CALL")
+        Close(form)
+    End Sub
+
+    <Fact>
+    Public Sub BrowseAddsOneTrailingBackslash()
+        Dim form As XC14700.Form1 = Open(Of XC14700.Form1)()
+        Run(Sub() form.FolderBrowserDialog1.SelectedPath = "/tmp")
+        Click(form, "cmd_browse")
+        Answer("OK")
+        Assert.Equal("/tmp\", Value(form, "cDefFilePath"))
+        Close(form)
+    End Sub
+
+    <Fact>
+    Public Sub WithoutTheCollectionsFormatTheFirstFormatIsShown()
+        Rows("update rptformat set formatname = 'OTHER' where formatname = 'ARCOLLECTIONS' returning 1")
+        Try
+            Dim form As XC14700.Form1 = Open(Of XC14700.Form1)()
+            Assert.Equal("STANDARD", Value(form, "cesaSelectedFormatName"))
+            Close(form)
+        Finally
+            Rows("update rptformat set formatname = 'ARCOLLECTIONS' where formatname = 'OTHER' returning 1")
+        End Try
+    End Sub
+
 End Class

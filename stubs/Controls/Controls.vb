@@ -128,4 +128,131 @@ Namespace Microsoft.Dynamics.SL.Controls
         End Function
     End Class
 
+    ''' <summary>A text field that holds a number or a date; its value is the buffer's, as text.</summary>
+    Public Class DSLNumber
+        Inherits TextBox
+        Implements IDSLField
+        Public Event ChkEvent As ChkEventHandler
+        Public Property FieldName As String = "" Implements IDSLField.FieldName
+        Public Property Level As String = "" Implements IDSLField.Level
+        Public Property PV As String = "" Implements IDSLField.PV
+        Public Property [Default] As String = "" Implements IDSLField.Default
+        Public Property Blankerr As Boolean Implements IDSLField.Blankerr
+        Public Property Heading As String = ""
+        Public Property DecimalPlaces As Integer
+        Public Property Max As Double
+        Public Property Min As Double
+        Public Property SpinIncrement As Short
+        Public Property Value As String Implements IDSLField.Value
+            Get
+                Return Text
+            End Get
+            Set(v As String)
+                Text = v
+            End Set
+        End Property
+        Public Sub RaiseChk(ByRef chk As String, ByRef ret As Short) Implements IDSLField.RaiseChk
+            RaiseEvent ChkEvent(chk, ret)
+        End Sub
+    End Class
+
+    Public Class DSLInteger
+        Inherits DSLNumber
+    End Class
+
+    Public Class DSLFloat
+        Inherits DSLNumber
+    End Class
+
+    Public Class DSLDate
+        Inherits DSLNumber
+    End Class
+
+    ''' <summary>A check box; the field holds 1 or 0.</summary>
+    Public Class DSLCheck
+        Inherits CheckBox
+        Implements IDSLField
+        Public Event ChkEvent As ChkEventHandler
+        Public Property FieldName As String = "" Implements IDSLField.FieldName
+        Public Property Level As String = "" Implements IDSLField.Level
+        Public Property PV As String = "" Implements IDSLField.PV
+        Public Property [Default] As String = "" Implements IDSLField.Default
+        Public Property Blankerr As Boolean Implements IDSLField.Blankerr
+        Public Property Heading As String = ""
+        Public Property TrueText As String = ""
+        Public Property FalseText As String = ""
+        Public Property Value As String Implements IDSLField.Value
+            Get
+                Return If(Checked, "1", "0")
+            End Get
+            Set(v As String)
+                Checked = (Val(v) <> 0)
+            End Set
+        End Property
+        Public Sub RaiseChk(ByRef chk As String, ByRef ret As Short) Implements IDSLField.RaiseChk
+            RaiseEvent ChkEvent(chk, ret)
+        End Sub
+    End Class
+
+    ''' <summary>An option button; the one that carries the FieldName holds the TrueText of the checked button of its group.</summary>
+    Public Class DSLOption
+        Inherits RadioButton
+        Implements IDSLField
+        Public Event ChkEvent As ChkEventHandler
+        Public Property FieldName As String = "" Implements IDSLField.FieldName
+        Public Property Level As String = "" Implements IDSLField.Level
+        Public Property PV As String = "" Implements IDSLField.PV
+        Public Property [Default] As String = "" Implements IDSLField.Default
+        Public Property Blankerr As Boolean Implements IDSLField.Blankerr
+        Public Property TrueText As String = ""
+        Private Function Group() As IEnumerable(Of DSLOption)
+            Return If(Parent Is Nothing, {Me}, Parent.Controls.OfType(Of DSLOption)())
+        End Function
+        Public Property Value As String Implements IDSLField.Value
+            Get
+                Return If(Group().FirstOrDefault(Function(o) o.Checked)?.TrueText, "")
+            End Get
+            Set(v As String)
+                For Each o As DSLOption In Group()
+                    o.Checked = (o.TrueText = v.Trim)
+                Next
+            End Set
+        End Property
+        Public Sub RaiseChk(ByRef chk As String, ByRef ret As Short) Implements IDSLField.RaiseChk
+            RaiseEvent ChkEvent(chk, ret)
+        End Sub
+    End Class
+
+    ''' <summary>
+    ''' A detail grid: one line per row of its memory array and a blank line at the end for a new
+    ''' one; the fields of its level show and edit the current line.
+    ''' </summary>
+    Public Class DSLGrid
+        Inherits DataGridView
+        Public Event LineChkEvent As LineChkEventHandler
+        Public Event LineGotFocusEvent As LineGotFocusEventHandler
+        Public Property OcxState As AxHost.State
+        Public Property DBNav As String = ""
+
+        Public Sub New()
+            AllowUserToAddRows = False
+            Me.ReadOnly = True
+            SelectionMode = DataGridViewSelectionMode.FullRowSelect
+            MultiSelect = False
+        End Sub
+        Public Sub SetSLDBNav(grid As DSLGrid, nav As String)
+            grid.DBNav = nav
+        End Sub
+        Public Function RaiseLineChk(maintFlg As Short) As Short
+            Dim ret As Short = 0
+            RaiseEvent LineChkEvent(0, maintFlg, ret)
+            Return ret
+        End Function
+        Public Function RaiseLineGotFocus(maintFlg As Short) As Short
+            Dim ret As Short = 0
+            RaiseEvent LineGotFocusEvent(maintFlg, ret)
+            Return ret
+        End Function
+    End Class
+
 End Namespace

@@ -41,6 +41,7 @@ Namespace Solomon.Kernel
 
         Public Sub Reset()
             Buffers.Clear()
+            Grids.Arrays.Clear()
             Fields.Clear()
             Shown.Clear()
             LevelStatus.Clear()
@@ -176,7 +177,8 @@ Namespace Solomon.Kernel
                 Return False
             End If
             Dim level As Integer = LevelOf(f)
-            Dim fetchesRecord As Boolean = IsKey(f) AndAlso LastKey(level) Is f
+            Dim grid As MemArray = Grids.OfLevel(level)
+            Dim fetchesRecord As Boolean = IsKey(f) AndAlso LastKey(level) Is f AndAlso grid Is Nothing
             Dim ret As Short = 0
             If Not fetchesRecord AndAlso value.Trim <> "" AndAlso Nav(f.PV) IsNot Nothing Then ret = NavFetch(f.PV, value, Nothing)
             Dim chk As String = value
@@ -188,6 +190,8 @@ Namespace Solomon.Kernel
             Store(f, chk)
             If fetchesRecord Then
                 FetchRecord(f, level)
+            ElseIf grid IsNot Nothing Then
+                Grids.Edited(grid)
             ElseIf level < 15 AndAlso Status(level) = 4 Then
                 Status(level) = 2
             End If
@@ -208,8 +212,14 @@ Namespace Solomon.Kernel
                 Next
                 Status(level) = 1
             End If
-            For Each f As IDSLField In Fields
-                Show(f)
+            ShowAll()
+            LoadDetails(level)
+        End Sub
+
+        ''' <summary>The grids of the level below a header that was just loaded.</summary>
+        Private Sub LoadDetails(level As Integer)
+            For Each a As MemArray In Grids.Arrays.Values.Where(Function(x) x.Grid IsNot Nothing AndAlso x.Level = level + 1).ToList()
+                Grids.Load(a.Grid)
             Next
         End Sub
 
@@ -223,15 +233,19 @@ Namespace Solomon.Kernel
 
         ''' <summary>The parameter values of a PV or DBNav: literals as written, fields from their buffers.</summary>
         Private Function NavArgs(parts As List(Of Match)) As List(Of String)
-            Return parts.Skip(1).Select(Function(p) If(p.Groups(2).Value.Contains("127") OrElse Not p.Groups(1).Value.Contains("."), p.Groups(1).Value, FieldText(p.Groups(1).Value))).ToList()
+            Return parts.Skip(1).Select(Function(p)
+                                            Dim nums As String() = p.Groups(2).Value.Split(";"c)
+                                            If nums.Length > 4 AndAlso Val(nums(4)) = 1 Then Return "%"
+                                            Return If(p.Groups(2).Value.Contains("127") OrElse Not p.Groups(1).Value.Contains("."), p.Groups(1).Value, FieldText(p.Groups(1).Value))
+                                        End Function).ToList()
         End Function
 
-        ''' <summary>All rows of a PV or DBNav with value as its last parameter.</summary>
+        ''' <summary>All rows of a PV or DBNav, with value (unless Nothing) as its last parameter.</summary>
         Public Function NavRows(navText As String, value As String) As List(Of Object())
             Dim parts As List(Of Match) = Nav(navText)
             If parts Is Nothing Then Return New List(Of Object())
             Dim args As List(Of String) = NavArgs(parts)
-            args.Add(RTrim(value))
+            If value IsNot Nothing Then args.Add(RTrim(value))
             Return Db.Rows(parts(0).Groups(1).Value, args)
         End Function
 
@@ -266,6 +280,7 @@ Namespace Solomon.Kernel
         End Function
 
         Private Function ActiveLevel() As Integer
+            If TypeOf Form.ActiveControl Is DSLGrid Then Return Grids.OfGrid(DirectCast(Form.ActiveControl, DSLGrid)).Level
             Dim f As IDSLField = TryCast(Form.ActiveControl, IDSLField)
             Return If(f IsNot Nothing AndAlso Fields.Contains(f), LevelOf(f), 0)
         End Function
@@ -321,6 +336,9 @@ Namespace Solomon.Kernel
         Private Sub Save()
             Dim active As IDSLField = TryCast(Form.ActiveControl, IDSLField)
             If active IsNot Nothing AndAlso Shown.ContainsKey(active) AndAlso active.Value <> Shown(active) AndAlso Not Check(active, active.Value) Then Return
+            For Each a As MemArray In Grids.Arrays.Values
+                If a.Grid IsNot Nothing AndAlso Not Grids.LeaveLine(a) Then Return
+            Next
             Dim levels As Integer = LevelCount()
             Dim changed As List(Of Integer) = Enumerable.Range(0, levels).Where(Function(l) Status(l) <> 4).ToList()
             For i As Integer = 0 To changed.Count - 1
@@ -329,7 +347,7 @@ Namespace Solomon.Kernel
             Try
                 Db.BeginTran()
                 For Each l As Integer In changed
-                    Db.WriteRow(WriteTable(l), HeaderBuffer(l).B, "U")
+                    If Grids.OfLevel(l) IsNot Nothing Then Grids.Write(Grids.OfLevel(l)) Else Db.WriteRow(WriteTable(l), HeaderBuffer(l).B, "U")
                 Next
                 Db.EndTran(True)
             Catch ex As Exception
@@ -339,17 +357,23 @@ Namespace Solomon.Kernel
             End Try
             For Each l As Integer In changed
                 Status(l) = 4
+                If Grids.OfLevel(l) IsNot Nothing Then Grids.Saved(Grids.OfLevel(l))
             Next
             StatusText("Saved")
         End Sub
 
-        Private Sub ShowAll()
+        Public Sub ShowAll()
             For Each f As IDSLField In Fields
                 Show(f)
             Next
         End Sub
 
         Private Sub NewRecord(level As Integer)
+            Dim grid As MemArray = Grids.OfLevel(level)
+            If grid IsNot Nothing Then
+                Grids.Entered(grid, grid.Rows.Count)
+                Return
+            End If
             If Update.RaiseNewLevel(CShort(level)) <> 0 Then Return
             ResetLevel(level)
             For l As Integer = level To LevelCount() - 1
@@ -361,7 +385,16 @@ Namespace Solomon.Kernel
         End Sub
 
         Private Sub DeleteRecord(level As Integer)
+            Dim grid As MemArray = Grids.OfLevel(level)
+            If grid IsNot Nothing Then
+                Grids.Delete(grid)
+                Grids.Display(grid)
+                Return
+            End If
             If MessBox("Delete the current record?", 4 + 32 + 256, Form.Text) <> 6 Then Return
+            For Each a As MemArray In Grids.Arrays.Values.Where(Function(x) x.Grid IsNot Nothing AndAlso x.Level > level)
+                a.Rows.ForEach(Sub(r) Db.WriteRow(a.Table, r.Values(0), "D"))
+            Next
             Db.WriteRow(WriteTable(level), HeaderBuffer(level).B, "D")
             ResetLevel(level)
             Status(level) = 4
@@ -403,6 +436,7 @@ Namespace Solomon.Kernel
             buf.B.FillFrom(rows(target))
             Status(level) = 4
             ShowAll()
+            LoadDetails(level)
         End Sub
 
         '---- other screens

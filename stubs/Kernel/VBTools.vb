@@ -2,6 +2,7 @@
 ' It does the host's work plainly: session from settings, data through PostgreSQL (Db.vb),
 ' screen binding and the toolbar (Bindings.vb), modal messages and the start of other screens.
 Imports System.Windows.Forms
+Imports Microsoft.Dynamics.SL.Controls
 
 Namespace Solomon.Kernel
 
@@ -132,6 +133,93 @@ Namespace Solomon.Kernel
         Public Function DParm(d As Integer) As String
             Return "'" & d & "' "
         End Function
+
+        '---- grids and memory arrays
+
+        Public Function DetailSetup(ByRef cursor As Short, grid As DSLGrid, p3 As Object, buf1 As SolomonDataObject, buf2 As SolomonDataObject, p6 As Object, p7 As Object) As Short
+            Return Grids.Open(grid, cursor, buf1, buf2)
+        End Function
+
+        ''' <summary>Adds an unbound buffer to every row of the grid's memory array.</summary>
+        Public Function DetailSetupExtend(grid As DSLGrid, extraBuf As SolomonDataObject) As Short
+            Dim a As MemArray = Grids.OfGrid(grid)
+            a.Bufs.Add(extraBuf)
+            For Each r As MemRow In a.Rows
+                r.Values.Add(CType(Activator.CreateInstance(extraBuf.GetType), SolomonDataObject))
+            Next
+            Return 0
+        End Function
+
+        Public Sub DetailLoad(grid As DSLGrid)
+            Grids.Load(grid)
+        End Sub
+
+        Public Function MOpen(flag As Short, buf1 As SolomonDataObject, p3 As Object, p4 As Object, p5 As Object) As Short
+            Return Grids.Open(Nothing, 0, buf1)
+        End Function
+
+        Public Sub MClose(h As Short)
+            Grids.Arrays.Remove(h)
+        End Sub
+
+        Private Function MoveTo(h As Short, row As Integer, ByRef maintFlg As Short) As Short
+            Dim a As MemArray = Grids.Arrays(h)
+            If row < 0 OrElse row >= a.Rows.Count Then Return 9
+            a.Current = row
+            Grids.ToBuffers(a)
+            maintFlg = a.Rows(row).Status
+            Return 0
+        End Function
+
+        Public Function MFirst(h As Short, ByRef maintFlg As Short) As Short
+            Return MoveTo(h, 0, maintFlg)
+        End Function
+
+        Public Function MNext(h As Short, ByRef maintFlg As Short) As Short
+            Return MoveTo(h, Grids.Arrays(h).Current + 1, maintFlg)
+        End Function
+
+        Public Function MLast(h As Short, ByRef maintFlg As Short) As Short
+            Return MoveTo(h, Grids.Arrays(h).Rows.Count - 1, maintFlg)
+        End Function
+
+        Public Sub MSetRow(h As Short, row As Short)
+            MoveTo(h, row - 1, 0)
+        End Sub
+
+        Public Function MGetRowNum(h As Short) As Short
+            Return CShort(Grids.Arrays(h).Current + 1)
+        End Function
+
+        Public Function MArrayCnt(h As Short) As Integer
+            Return Grids.Arrays(h).Rows.Count
+        End Function
+
+        ''' <summary>Writes the buffers back into the current row; a changed bound value marks the row changed.</summary>
+        Public Sub MUpdate(h As Short)
+            Dim a As MemArray = Grids.Arrays(h)
+            Dim changed As Boolean = a.Current >= a.Rows.Count OrElse Not a.Rows(a.Current).Values(0).ColumnValues().SequenceEqual(a.Bufs(0).ColumnValues())
+            Grids.FromBuffers(a, changed)
+        End Sub
+
+        Public Sub MInsert(h As Short)
+            Dim a As MemArray = Grids.Arrays(h)
+            a.Current = a.Rows.Count
+            Grids.FromBuffers(a, True)
+        End Sub
+
+        Public Function MDelete(h As Short, ByRef maintFlg As Short) As Short
+            Return Grids.Delete(Grids.Arrays(h))
+        End Function
+
+        Public Sub MDisplay(h As Short)
+            Grids.Display(Grids.Arrays(h))
+        End Sub
+
+        Public Sub MSetLineStatus(h As Short, status As Short)
+            Dim a As MemArray = Grids.Arrays(h)
+            If a.Current < a.Rows.Count Then a.Rows(a.Current).Status = status
+        End Sub
 
         '---- dates: an Integer date is yyyymmdd
 

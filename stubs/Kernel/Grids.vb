@@ -1,0 +1,196 @@
+' Stand-in for the host ERP's kernel: memory arrays and the detail grids that show them. A row
+' holds a copy of each of its buffers and a status: 0 new, 2 changed, 4 unchanged.
+Imports Microsoft.Dynamics.SL.Controls
+
+Namespace Solomon.Kernel
+
+    Friend Class MemRow
+        Public Values As New List(Of SolomonDataObject)
+        Public Status As Short
+    End Class
+
+    Friend Class MemArray
+        Public Grid As DSLGrid
+        Public Bufs As New List(Of SolomonDataObject)
+        Public Level As Integer = 15
+        Public Table As String = ""
+        Public Rows As New List(Of MemRow)
+        Public Deleted As New List(Of MemRow)
+        ''' <summary>The current row; Rows.Count is the blank line for a new row.</summary>
+        Public Current As Integer
+        ''' <summary>The current line was edited since it was entered.</summary>
+        Public Dirty As Boolean
+    End Class
+
+    Friend Module Grids
+
+        Public ReadOnly Arrays As New Dictionary(Of Short, MemArray)
+        Private Moving As Boolean
+
+        Public Function Open(grid As DSLGrid, cursor As Short, ParamArray bufs As SolomonDataObject()) As Short
+            Dim c As SqlCursorInfo = Db.Cursor(cursor)
+            Dim a As New MemArray With {.Grid = grid, .Level = If(grid Is Nothing, 15, c.Level), .Table = c.WriteTables.Split(","c)(0).Trim}
+            a.Bufs.AddRange(bufs.Where(Function(b) b IsNot Nothing))
+            Dim h As Short = CShort(Arrays.Keys.DefaultIfEmpty(0).Max() + 1)
+            Arrays(h) = a
+            If grid IsNot Nothing Then
+                grid.Columns.Clear()
+                For Each f As IDSLField In LevelFields(a)
+                    grid.Columns.Add(DirectCast(f, Control).Name, DirectCast(f, Control).Name)
+                Next
+                AddHandler grid.CurrentCellChanged, Sub() Entered(a, If(grid.CurrentCell Is Nothing, a.Current, grid.CurrentCell.RowIndex))
+                Display(a)
+            End If
+            Return h
+        End Function
+
+        Public Function OfGrid(grid As DSLGrid) As MemArray
+            Return Arrays.Values.First(Function(a) a.Grid Is grid)
+        End Function
+
+        Public Function OfLevel(level As Integer) As MemArray
+            Return Arrays.Values.FirstOrDefault(Function(a) a.Grid IsNot Nothing AndAlso a.Level = level)
+        End Function
+
+        Private Function LevelFields(a As MemArray) As List(Of IDSLField)
+            Return Bindings.Fields.Where(Function(f) a.Bufs.Contains(Bindings.BufferOf(f).B) AndAlso Bindings.LevelOf(f) = a.Level).ToList()
+        End Function
+
+        Private Function Copy(b As SolomonDataObject) As SolomonDataObject
+            Dim c As SolomonDataObject = CType(Activator.CreateInstance(b.GetType), SolomonDataObject)
+            c.CopyClass(b)
+            Return c
+        End Function
+
+        Private Function Blank(b As SolomonDataObject) As SolomonDataObject
+            Dim reg As Bindings.Buffer = Bindings.Buffers.Values.FirstOrDefault(Function(x) x.B Is b)
+            Return If(reg IsNot Nothing AndAlso reg.N IsNot Nothing, Copy(reg.N), CType(Activator.CreateInstance(b.GetType), SolomonDataObject))
+        End Function
+
+        ''' <summary>Puts the current row into the buffers: blank values on the new line.</summary>
+        Public Sub ToBuffers(a As MemArray)
+            For i As Integer = 0 To a.Bufs.Count - 1
+                a.Bufs(i).CopyClass(If(a.Current < a.Rows.Count, a.Rows(a.Current).Values(i), Blank(a.Bufs(i))))
+            Next
+        End Sub
+
+        ''' <summary>Writes the buffers into the current row; on the new line this makes a new row.</summary>
+        Public Sub FromBuffers(a As MemArray, marksChange As Boolean)
+            If a.Current >= a.Rows.Count Then
+                a.Rows.Add(New MemRow With {.Status = 0})
+                a.Current = a.Rows.Count - 1
+                marksChange = True
+            ElseIf a.Rows(a.Current).Status = 4 AndAlso marksChange Then
+                a.Rows(a.Current).Status = 2
+            End If
+            a.Rows(a.Current).Values = a.Bufs.Select(AddressOf Copy).ToList()
+            If marksChange AndAlso a.Level < 15 Then Bindings.Status(a.Level) = 2
+        End Sub
+
+        ''' <summary>A field of the grid's level was changed: the current line takes it.</summary>
+        Public Sub Edited(a As MemArray)
+            FromBuffers(a, True)
+            a.Dirty = True
+            Display(a)
+        End Sub
+
+        Public Sub Display(a As MemArray)
+            If a.Grid Is Nothing Then Return
+            Moving = True
+            Dim fields As List(Of IDSLField) = LevelFields(a)
+            a.Grid.Rows.Clear()
+            For Each r As MemRow In a.Rows
+                a.Grid.Rows.Add(fields.Select(Function(f) CellText(a, r, f)).ToArray())
+            Next
+            a.Grid.Rows.Add()
+            If a.Grid.Columns.Count > 0 Then a.Grid.CurrentCell = a.Grid.Rows(Math.Min(a.Current, a.Rows.Count)).Cells(0)
+            Moving = False
+            For Each f As IDSLField In fields
+                Bindings.Show(f)
+            Next
+        End Sub
+
+        Private Function CellText(a As MemArray, r As MemRow, f As IDSLField) As Object
+            Dim i As Integer = a.Bufs.IndexOf(Bindings.BufferOf(f).B)
+            Dim name As String = f.FieldName.Split(""""c)(1).Split("."c)(1)
+            Dim p As Reflection.PropertyInfo = r.Values(i).GetType.GetProperty(name, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+            Return If(p Is Nothing, "", CStr(p.GetValue(r.Values(i))).TrimEnd())
+        End Function
+
+        ''' <summary>Leaves the current line: its LineChkEvent when it was edited; False when refused.</summary>
+        Public Function LeaveLine(a As MemArray) As Boolean
+            If Not a.Dirty OrElse a.Current >= a.Rows.Count Then Return True
+            If a.Grid.RaiseLineChk(a.Rows(a.Current).Status) = 32000 Then Return False
+            FromBuffers(a, False)
+            a.Dirty = False
+            Return True
+        End Function
+
+        ''' <summary>A line is entered: the one left is checked, the new one shown and its LineGotFocusEvent raised.</summary>
+        Public Sub Entered(a As MemArray, index As Integer)
+            If Moving OrElse index = a.Current Then Return
+            Dim old As Integer = a.Current
+            If LeaveLine(a) Then
+                a.Current = Math.Min(index, a.Rows.Count)
+                ToBuffers(a)
+                If a.Grid.RaiseLineGotFocus(If(a.Current < a.Rows.Count, a.Rows(a.Current).Status, 0S)) <> 32000 Then
+                    Display(a)
+                    Return
+                End If
+                a.Current = old
+                ToBuffers(a)
+            End If
+            Display(a)
+        End Sub
+
+        ''' <summary>Reloads the grid's rows through its DBNav, header keys read now, its own key as a wildcard.</summary>
+        Public Sub Load(grid As DSLGrid)
+            Dim a As MemArray = OfGrid(grid)
+            Dim rows As List(Of Object()) = Bindings.NavRows(grid.DBNav, Nothing)
+            a.Rows.Clear()
+            a.Deleted.Clear()
+            For Each row As Object() In rows
+                Dim r As New MemRow With {.Status = 4}
+                For Each b As SolomonDataObject In a.Bufs
+                    r.Values.Add(Blank(b))
+                Next
+                r.Values(0).FillFrom(row)
+                a.Rows.Add(r)
+            Next
+            a.Current = 0
+            a.Dirty = False
+            ToBuffers(a)
+            Display(a)
+        End Sub
+
+        ''' <summary>Writes the array's new, changed and deleted rows to its table.</summary>
+        Public Sub Write(a As MemArray)
+            For Each r As MemRow In a.Deleted
+                Db.WriteRow(a.Table, r.Values(0), "D")
+            Next
+            For Each r As MemRow In a.Rows.Where(Function(x) x.Status <> 4)
+                Db.WriteRow(a.Table, r.Values(0), "U")
+            Next
+        End Sub
+
+        Public Sub Saved(a As MemArray)
+            a.Deleted.Clear()
+            For Each r As MemRow In a.Rows
+                r.Status = 4
+            Next
+        End Sub
+
+        ''' <summary>Deletes the current row; the next one becomes current. 9 when none is left after it.</summary>
+        Public Function Delete(a As MemArray) As Short
+            If a.Current >= a.Rows.Count Then Return 9
+            If a.Rows(a.Current).Status <> 0 Then a.Deleted.Add(a.Rows(a.Current))
+            a.Rows.RemoveAt(a.Current)
+            a.Dirty = False
+            If a.Level < 15 Then Bindings.Status(a.Level) = 2
+            ToBuffers(a)
+            Return If(a.Current < a.Rows.Count, 0S, 9S)
+        End Function
+
+    End Module
+
+End Namespace

@@ -60,11 +60,16 @@ Public Module Ui
             If box IsNot Nothing Then Exit For
         Next
         Assert.NotNull(box)
-        Return Run(Function()
-                       Dim text As String = CStr(box.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(box))
-                       box.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
-                       Return text
-                   End Function)
+        Dim text As String = Run(Function()
+                                     Dim t As String = CStr(box.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(box))
+                                     box.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
+                                     Return t
+                                 End Function)
+        For i As Integer = 1 To 100
+            If OpenMessage() IsNot box Then Exit For
+        Next
+        Settle()
+        Return text
     End Function
 
     ''' <summary>Opens a screen's Form1 as the program does, with its start parameters, and answers the nag.</summary>

@@ -115,7 +115,7 @@ Partial Friend Class Form1
         If MaintFlg = 0 Then
             With sdoXNAACTIONUSR.bxnaActionUsr
 
-                .ActionID = Module1.bxaction.actionid
+                .ActionID = Module2.bxaction.actionid
                 .Status = "A"
                 ' New lines start as Active and take the header's ActionID, so each user row stays
                 ' keyed to the action shown.
@@ -128,7 +128,7 @@ Partial Friend Class Form1
         If MaintFlg = 2 Then
             With sdoXNAACTIONUSR.bxnaActionUsr
 
-                .ActionID = Module1.bxaction.actionid
+                .ActionID = Module2.bxaction.actionid
                 SetTDSFields(.Crtd_Datetime, .Crtd_Prog, .Crtd_User, .LUpd_DateTime, .LUpd_Prog, .LUpd_User)
 
             End With

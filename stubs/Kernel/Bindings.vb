@@ -102,7 +102,7 @@ Namespace Solomon.Kernel
             Return Buffers(Parse(f.FieldName)(0))
         End Function
 
-        Private Function PropertyOf(buf As SolomonDataObject, name As String) As Reflection.PropertyInfo
+        Public Function PropertyOf(buf As SolomonDataObject, name As String) As Reflection.PropertyInfo
             Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase
             Return If(buf.GetType.GetProperty(name, flags), buf.GetType.GetProperty(name & "_Renamed", flags))
         End Function
@@ -343,6 +343,8 @@ Namespace Solomon.Kernel
             Dim changed As List(Of Integer) = Enumerable.Range(0, levels).Where(Function(l) Status(l) <> 4).ToList()
             For i As Integer = 0 To changed.Count - 1
                 If Update.RaiseUpdate(CShort(changed(i)), CShort(If(Status(changed(i)) = 1, -1, 0)), CShort(i), CShort(changed.Count - i - 1)) <> 0 Then Return
+                Dim grid As MemArray = Grids.OfLevel(changed(i))
+                If grid IsNot Nothing AndAlso grid.Current < grid.Rows.Count Then Grids.FromBuffers(grid, False)
             Next
             Try
                 Db.BeginTran()

@@ -39,7 +39,8 @@ Namespace Solomon.Kernel
                     grid.Columns.Add(DirectCast(f, Control).Name, DirectCast(f, Control).Name)
                 Next
                 AddHandler grid.CurrentCellChanged, Sub() Entered(a, If(grid.CurrentCell Is Nothing, a.Current, grid.CurrentCell.RowIndex))
-                Display(a)
+                ' A grid of the first level has no header above it: it lists its rows at once.
+                If a.Level = 0 Then Load(grid) Else Display(a)
             End If
             Return h
         End Function
@@ -112,8 +113,7 @@ Namespace Solomon.Kernel
 
         Private Function CellText(a As MemArray, r As MemRow, f As IDSLField) As Object
             Dim i As Integer = a.Bufs.IndexOf(Bindings.BufferOf(f).B)
-            Dim name As String = f.FieldName.Split(""""c)(1).Split("."c)(1)
-            Dim p As Reflection.PropertyInfo = r.Values(i).GetType.GetProperty(name, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+            Dim p As Reflection.PropertyInfo = Bindings.PropertyOf(r.Values(i), f.FieldName.Split(""""c)(1).Split("."c)(1))
             Return If(p Is Nothing, "", CStr(p.GetValue(r.Values(i))).TrimEnd())
         End Function
 

@@ -125,6 +125,11 @@ Namespace Solomon.Kernel
             Return Bindings.NavFetch(DirectCast(ctrl, IDSLField).PV, chkStrg, buf)
         End Function
 
+        ''' <summary>Fetches the record that the control's DBNav names, with chkStrg as its key.</summary>
+        Public Function DBNavFetch1(ctrl As Control, ByRef cursor As Short, chkStrg As String, buf As SolomonDataObject) As Short
+            Return Bindings.NavFetch(CStr(CallByName(ctrl, "DBNav", CallType.Get)), chkStrg, buf)
+        End Function
+
         ''' <summary>A quoted SQL literal, closed by a space so that several can follow a procedure name.</summary>
         Public Function SParm(value As String) As String
             Return "'" & RTrim(value).Replace("'", "''") & "' "

@@ -24,26 +24,45 @@ Public Module Ui
         ready.WaitOne()
     End Sub
 
+    ''' <summary>Runs on the UI thread and waits for it; a screen that hangs fails the test after 30 seconds.</summary>
     Public Function Run(Of T)(f As Func(Of T)) As T
         Start()
-        Return DirectCast(Pump.Invoke(f), T)
+        Dim call1 As IAsyncResult = Pump.BeginInvoke(f)
+        If Not call1.AsyncWaitHandle.WaitOne(30000) Then Throw New TimeoutException("The screen did not answer.")
+        Return DirectCast(Pump.EndInvoke(call1), T)
     End Function
 
     Public Sub Run(a As Action)
-        Start()
-        Pump.Invoke(a)
+        Run(Function()
+                a()
+                Return True
+            End Function)
     End Sub
 
     ''' <summary>Starts an action that may open a message box, without waiting for it.</summary>
     Public Sub Post(a As Action)
         Start()
-        Pump.BeginInvoke(a)
+        Pump.BeginInvoke(Sub()
+                             Try
+                                 a()
+                             Catch ex As Exception
+                                 Failure = ex
+                             End Try
+                         End Sub)
     End Sub
+
+    ''' <summary>What the screen threw while running a posted action; the next Settle fails with it.</summary>
+    Private Failure As Exception
 
     ''' <summary>Waits until what was posted has run, or has opened a message box.</summary>
     Public Sub Settle()
         Thread.Sleep(50)
         Run(Sub() Application.DoEvents())
+        If Failure IsNot Nothing Then
+            Dim ex As Exception = Failure
+            Failure = Nothing
+            Throw New Exception("The screen failed", ex)
+        End If
     End Sub
 
     ''' <summary>The modal message box that is open, or Nothing.</summary>
@@ -117,6 +136,22 @@ Public Module Ui
         Post(Sub() form.Controls.OfType(Of ToolStrip).First(Function(t) t.Name = "Toolbar").Items(button).PerformClick())
         Settle()
     End Sub
+
+    ''' <summary>Goes to a line of a grid; the line after the last is the blank one for a new row.</summary>
+    Public Sub Line(form As Form, grid As String, index As Integer)
+        Dim g As DataGridView = DirectCast(Field(form, grid), DataGridView)
+        Post(Sub()
+                 g.Focus()
+                 g.CurrentCell = g.Rows(index).Cells(0)
+             End Sub)
+        Settle()
+    End Sub
+
+    ''' <summary>The lines of a grid as their cells' texts, without the blank line.</summary>
+    Public Function Lines(form As Form, grid As String) As List(Of String())
+        Dim g As DataGridView = DirectCast(Field(form, grid), DataGridView)
+        Return Run(Function() g.Rows.Cast(Of DataGridViewRow).Take(g.Rows.Count - 1).Select(Function(r) r.Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)).ToArray()).ToList())
+    End Function
 
     Public Sub Click(form As Form, name As String)
         Dim c As Control = Field(form, name)

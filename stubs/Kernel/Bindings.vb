@@ -50,9 +50,8 @@ Namespace Solomon.Kernel
 
         Public Property Status(level As Integer) As Short
             Get
-                Dim s As Short = 4
-                LevelStatus.TryGetValue(level, s)
-                Return s
+                Dim s As Short
+                Return If(LevelStatus.TryGetValue(level, s), s, 4S)
             End Get
             Set(value As Short)
                 LevelStatus(level) = value

@@ -34,16 +34,28 @@ Namespace Solomon.Kernel
             Dim h As Short = CShort(Arrays.Keys.DefaultIfEmpty(0).Max() + 1)
             Arrays(h) = a
             If grid IsNot Nothing Then
-                grid.Columns.Clear()
-                For Each f As IDSLField In LevelFields(a)
-                    grid.Columns.Add(DirectCast(f, Control).Name, DirectCast(f, Control).Name)
-                Next
-                AddHandler grid.CurrentCellChanged, Sub() Entered(a, If(grid.CurrentCell Is Nothing, a.Current, grid.CurrentCell.RowIndex))
+                ' The designers size the grid as a bar; it is made tall enough to show its lines.
+                grid.Height = Math.Max(grid.Height, 150)
+                MakeColumns(a)
+                ' A line is entered once the grid has finished moving its current cell.
+                AddHandler grid.CurrentCellChanged, Sub()
+                                                        If Moving OrElse grid.CurrentCell Is Nothing Then Return
+                                                        Dim index As Integer = grid.CurrentCell.RowIndex
+                                                        grid.BeginInvoke(New Action(Sub() Entered(a, index)))
+                                                    End Sub
                 ' A grid of the first level has no header above it: it lists its rows at once.
                 If a.Level = 0 Then Load(grid) Else Display(a)
             End If
             Return h
         End Function
+
+        ''' <summary>One column for each field of the grid's level.</summary>
+        Public Sub MakeColumns(a As MemArray)
+            a.Grid.Columns.Clear()
+            For Each f As IDSLField In LevelFields(a)
+                a.Grid.Columns.Add(DirectCast(f, Control).Name, DirectCast(f, Control).Name)
+            Next
+        End Sub
 
         Public Function OfGrid(grid As DSLGrid) As MemArray
             Return Arrays.Values.First(Function(a) a.Grid Is grid)
@@ -68,11 +80,12 @@ Namespace Solomon.Kernel
             Return If(reg IsNot Nothing AndAlso reg.N IsNot Nothing, Copy(reg.N), CType(Activator.CreateInstance(b.GetType), SolomonDataObject))
         End Function
 
-        ''' <summary>Puts the current row into the buffers: blank values on the new line.</summary>
+        ''' <summary>Puts the current row into the buffers: blank values and the fields' defaults on the new line.</summary>
         Public Sub ToBuffers(a As MemArray)
             For i As Integer = 0 To a.Bufs.Count - 1
                 a.Bufs(i).CopyClass(If(a.Current < a.Rows.Count, a.Rows(a.Current).Values(i), Blank(a.Bufs(i))))
             Next
+            If a.Current >= a.Rows.Count AndAlso a.Grid IsNot Nothing Then LevelFields(a).ForEach(AddressOf Bindings.ApplyDefault)
         End Sub
 
         ''' <summary>Writes the buffers into the current row; on the new line this makes a new row.</summary>
@@ -103,7 +116,7 @@ Namespace Solomon.Kernel
             For Each r As MemRow In a.Rows
                 a.Grid.Rows.Add(fields.Select(Function(f) CellText(a, r, f)).ToArray())
             Next
-            a.Grid.Rows.Add()
+            a.Grid.Rows.Add(fields.Select(Function(f) CObj("")).ToArray())
             If a.Grid.Columns.Count > 0 Then a.Grid.CurrentCell = a.Grid.Rows(Math.Min(a.Current, a.Rows.Count)).Cells(0)
             Moving = False
             For Each f As IDSLField In fields
@@ -128,17 +141,15 @@ Namespace Solomon.Kernel
 
         ''' <summary>A line is entered: the one left is checked, the new one shown and its LineGotFocusEvent raised.</summary>
         Public Sub Entered(a As MemArray, index As Integer)
-            If Moving OrElse index = a.Current Then Return
+            If index = a.Current Then Return
             Dim old As Integer = a.Current
             If LeaveLine(a) Then
                 a.Current = Math.Min(index, a.Rows.Count)
                 ToBuffers(a)
-                If a.Grid.RaiseLineGotFocus(If(a.Current < a.Rows.Count, a.Rows(a.Current).Status, 0S)) <> 32000 Then
-                    Display(a)
-                    Return
+                If a.Grid.RaiseLineGotFocus(If(a.Current < a.Rows.Count, a.Rows(a.Current).Status, 0S)) = 32000 Then
+                    a.Current = old
+                    ToBuffers(a)
                 End If
-                a.Current = old
-                ToBuffers(a)
             End If
             Display(a)
         End Sub

@@ -12,7 +12,7 @@ Namespace Solomon.Kernel
         Public CpnyID As String = If(Environment.GetEnvironmentVariable("SL_CPNYID"), "0010")
         ''' <summary>The host's own database name; it is not a setting.</summary>
         Public DBName As String = "COLLECTIONS"
-        Public ScrnNbr As String = IO.Path.GetFileNameWithoutExtension(Reflection.Assembly.GetEntryAssembly()?.Location)
+        Public ScrnNbr As String = ""
         Public Today As Integer = CInt(Date.Today.ToString("yyyyMMdd"))
     End Class
 
@@ -36,8 +36,13 @@ Namespace Solomon.Kernel
 
         '---- screen life cycle
 
-        ''' <summary>Starts a screen: clears the kernel's state and takes the parameters it was started with.</summary>
+        ''' <summary>
+        ''' Starts a screen: clears the kernel's state, takes the screen number from the calling
+        ''' screen's program and the parameters it was started with.
+        ''' </summary>
+        <Runtime.CompilerServices.MethodImpl(Runtime.CompilerServices.MethodImplOptions.NoInlining)>
         Public Sub ApplInit()
+            bpes.ScrnNbr = Reflection.Assembly.GetCallingAssembly().GetName().Name
             Db.Reset()
             Bindings.Reset()
             Parms.Clear()
@@ -152,6 +157,8 @@ Namespace Solomon.Kernel
             For Each r As MemRow In a.Rows
                 r.Values.Add(CType(Activator.CreateInstance(extraBuf.GetType), SolomonDataObject))
             Next
+            Grids.MakeColumns(a)
+            Grids.Display(a)
             Return 0
         End Function
 

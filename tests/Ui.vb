@@ -91,12 +91,26 @@ Public Module Ui
         Return text
     End Function
 
-    ''' <summary>Opens a screen's Form1 as the program does, with its start parameters, and answers the nag.</summary>
-    Public Function Open(Of F As {Form, New})(Optional parms As String = Nothing) As F
+    ''' <summary>The texts of the open dialog's controls and list items.</summary>
+    Public Function DialogTexts() As List(Of String)
+        Dim box As Form = OpenMessage()
+        Assert.NotNull(box)
+        Return Run(Function() AllControls(box).SelectMany(Function(c) If(TypeOf c Is ComboBox, DirectCast(c, ComboBox).Items.Cast(Of Object).Select(Function(i) i.ToString), {c.Text})).ToList())
+    End Function
+
+    Private Function AllControls(parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(AllControls(c)))
+    End Function
+
+    ''' <summary>
+    ''' Opens a screen's Form1 as the program does, with its start parameters, and answers the
+    ''' nag of the unregistered package.
+    ''' </summary>
+    Public Function Open(Of F As {Form, New})(Optional parms As String = Nothing, Optional nag As Boolean = True) As F
         Environment.SetEnvironmentVariable("SL_PARMS", parms)
         Dim form As F = Run(Function() New F())
         Post(Sub() form.Show())
-        Assert.Contains("has not been registered", Answer("OK"))
+        If nag Then Assert.Contains("has not been registered", Answer("OK"))
         Settle()
         Return form
     End Function

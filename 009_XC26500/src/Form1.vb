@@ -102,7 +102,7 @@ Partial Friend Class Form1
         BrowseDialog.InitialDirectory = OFN.sInitialDir
         BrowseDialog.Filter = OFN.sFilter
         BrowseDialog.FilterIndex = OFN.nFilterIndex
-        BrowseDialog.FileName = OFN.sFile
+        BrowseDialog.FileName = Trim(Replace(OFN.sFile, vbNullChar, ""))
         BrowseDialog.DefaultExt = OFN.sDefFileExt
         BrowseDialog.Title = OFN.sDialogTitle
 

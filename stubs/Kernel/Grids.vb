@@ -20,6 +20,8 @@ Namespace Solomon.Kernel
         Public Current As Integer
         ''' <summary>The current line was edited since it was entered.</summary>
         Public Dirty As Boolean
+        ''' <summary>The current line's LineGotFocusEvent was raised.</summary>
+        Public Focused As Boolean
     End Class
 
     Friend Module Grids
@@ -43,6 +45,11 @@ Namespace Solomon.Kernel
                                                         Dim index As Integer = grid.CurrentCell.RowIndex
                                                         grid.BeginInvoke(New Action(Sub() Entered(a, index)))
                                                     End Sub
+                ' Going into the grid or a field of its level enters its current line.
+                AddHandler grid.Enter, Sub() Entered(a, a.Current)
+                For Each f As IDSLField In LevelFields(a)
+                    AddHandler DirectCast(f, Control).Enter, Sub() Entered(a, a.Current)
+                Next
                 ' A grid of the first level has no header above it: it lists its rows at once.
                 If a.Level = 0 Then Load(grid) Else Display(a)
             End If
@@ -141,11 +148,12 @@ Namespace Solomon.Kernel
 
         ''' <summary>A line is entered: the one left is checked, the new one shown and its LineGotFocusEvent raised.</summary>
         Public Sub Entered(a As MemArray, index As Integer)
-            If index = a.Current Then Return
+            If index = a.Current AndAlso a.Focused Then Return
             Dim old As Integer = a.Current
             If LeaveLine(a) Then
                 a.Current = Math.Min(index, a.Rows.Count)
                 ToBuffers(a)
+                a.Focused = True
                 If a.Grid.RaiseLineGotFocus(If(a.Current < a.Rows.Count, a.Rows(a.Current).Status, 0S)) = 32000 Then
                     a.Current = old
                     ToBuffers(a)
@@ -170,6 +178,7 @@ Namespace Solomon.Kernel
             Next
             a.Current = 0
             a.Dirty = False
+            a.Focused = False
             ToBuffers(a)
             Display(a)
         End Sub

@@ -450,10 +450,32 @@ Namespace Solomon.Kernel
         End Function
 
         ''' <summary>
+        ''' The report runner: its parameters are values each followed by a switch (/RUN, /FORMAT,
+        ''' /WHERE, /EXPFILENAME, /EXPFORMAT, /PSCRN). It writes a plain file naming the report,
+        ''' format and selection: the export file when one is named, else one in the print folder.
+        ''' </summary>
+        Private Sub RunReport(parms As String)
+            Dim parts As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+            For Each p As String In parms.Split(PRMSEP(0))
+                Dim i As Integer = p.LastIndexOf("/"c)
+                If i >= 0 Then parts(p.Substring(i + 1).Trim) = p.Substring(0, i).Trim
+            Next
+            Dim value As Func(Of String, String) = Function(k) If(parts.ContainsKey(k), parts(k), "")
+            Dim file As String = value("EXPFILENAME").Replace("\"c, IO.Path.DirectorySeparatorChar)
+            If file = "" Then file = HostFolder() & "print/" & value("RUN") & ".txt"
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(file))
+            IO.File.WriteAllText(file, "Report: " & value("RUN") & vbLf & "Format: " & value("FORMAT") & vbLf & "Selection: " & value("WHERE") & vbLf & "Export format: " & value("EXPFORMAT") & vbLf)
+        End Sub
+
+        ''' <summary>
         ''' Starts a screen of this program by its number, handing it the parameters; a host screen
         ''' that is not here is recorded in the host folder's calls.log.
         ''' </summary>
         Public Sub StartScreen(program As String, parms As String, values As List(Of String), wait As Boolean)
+            If program = "ROI" Then
+                RunReport(parms)
+                Return
+            End If
             Dim exe As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, program & ".exe")
             If IO.File.Exists(exe) Then
                 Dim psi As New ProcessStartInfo(Process.GetCurrentProcess().MainModule.FileName, """" & exe & """") With {.UseShellExecute = False}

@@ -204,7 +204,9 @@ Namespace Solomon.Kernel
         End Function
 
         Public Function MArrayCnt(h As Short) As Integer
-            Return Grids.Arrays(h).Rows.Count
+            Dim a As MemArray = Grids.Arrays(h)
+            ' The new line that is being typed counts too.
+            Return a.Rows.Count + If(a.Focused AndAlso a.Current >= a.Rows.Count, 1, 0)
         End Function
 
         ''' <summary>Writes the buffers back into the current row; a changed bound value marks the row changed.</summary>

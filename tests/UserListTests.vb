@@ -1,0 +1,80 @@
+Imports Xunit
+
+' XC16700: a user's customer list; XC26600: a user's named lists.
+<Collection("Screens")>
+Public Class UserListTests
+
+    Private Sub GiveCustomers(user As String, ParamArray customers As String())
+        For Each c As String In customers
+            Rows("insert into xusercustlist (userid, custid, custname) values (@p0, @p1, 'Listed') returning 1", user, c)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AUsersCustomersLoadAndANewOneIsSavedWithItsNameAndStamps()
+        GiveCustomers("JSMITH", "C001")
+        Dim form As XC16700.Form1 = Open(Of XC16700.Form1)()
+        Type(form, "cUserID", "JSMITH")
+        Assert.Equal({"C001"}, Lines(form, "SAFGrid1").Select(Function(l) l(0)))
+        Line(form, "SAFGrid1", 1)
+        Type(form, "cCustID", "C002")
+        Assert.Equal("Baker Hardware", Value(form, "cCustName"))
+        Press(form, "Save")
+        Assert.Equal({"Baker Hardware", "XC16700", "SYSADMIN"}, Rows("select custname, crtd_prog, lupd_user from xusercustlist where userid = 'JSMITH' and custid = 'C002'")(0))
+        Close(form)
+    End Sub
+
+    <Fact>
+    Public Sub AFourthCustomerIsRefusedWhileUnregistered()
+        GiveCustomers("MBROWN", "C001", "C002", "C003")
+        Dim form As XC16700.Form1 = Open(Of XC16700.Form1)()
+        Type(form, "cUserID", "MBROWN")
+        Line(form, "SAFGrid1", 3)
+        Type(form, "cCustID", "C004")
+        Assert.Contains("A maximum of 3 customers", Answer("OK"))
+        Run(Sub() form.cCustID.Text = "")
+        Close(form)
+    End Sub
+
+    <Fact>
+    Public Sub LoadAllKeepsThreeCustomersOnTheGridWhileUnregistered()
+        Dim form As XC16700.Form1 = Open(Of XC16700.Form1)()
+        Type(form, "cUserID", "SYSADMIN")
+        Click(form, "cmdLoadAll")
+        Assert.Contains("A maximum of 3 Customers", Answer("OK"))
+        Assert.Equal(3, Lines(form, "SAFGrid1").Count)
+        Assert.Equal(5L, Scalar("select count(*) from xusercustlist where userid = 'SYSADMIN'"))
+        Close(form)
+    End Sub
+
+    <Fact>
+    Public Sub PrintRunsTheListReportForTheUserOnlyOnYes()
+        Dim report As String = HostFolder() & "print/XCR92.txt"
+        IO.File.Delete(report)
+        Dim form As XC16700.Form1 = Open(Of XC16700.Form1)()
+        Type(form, "cUserID", "JSMITH")
+        Click(form, "cmdPrintList")
+        Answer("No")
+        Assert.False(IO.File.Exists(report))
+        Click(form, "cmdPrintList")
+        Assert.Contains("Print user's customer list?", Answer("Yes"))
+        Assert.Equal({"Report: XCR92", "Format: XCR92", "Selection: [UserID] = 'JSMITH'", "Export format: "}, IO.File.ReadAllLines(report))
+        Close(form)
+    End Sub
+
+    <Fact>
+    Public Sub TheSignedInUsersListsAreShownAddedAndChanged()
+        Rows("insert into xuserlists (userid, listid, listname) values ('SYSADMIN', 'L1', 'First') returning 1")
+        Dim form As XC26600.Form1 = Open(Of XC26600.Form1)()
+        Assert.Equal("SYSADMIN", Value(form, "cUserID"))
+        Assert.Equal({"L1", "First"}, Lines(form, "SAFGrid1")(0))
+        Type(form, "cListName", "Renamed")
+        Line(form, "SAFGrid1", 1)
+        Type(form, "cCustID", "L2")
+        Type(form, "cListName", "Second")
+        Press(form, "Save")
+        Assert.Equal({({"L1", "Renamed", "XC26600"}), ({"L2", "Second", "XC26600"})}, Rows("select listid, listname, lupd_prog from xuserlists where userid = 'SYSADMIN' order by listid"))
+        Close(form)
+    End Sub
+
+End Class

@@ -16,7 +16,11 @@ printf '<values>\n<value name="ParentDirectory"\ntype="string">%s/stubs/host/</v
 
 if [ ! -f "$top/.pgdata/PG_VERSION" ]; then
   mkdir -p "$top/.pgdata"
-  [ "$(id -u)" = 0 ] && chown postgres "$top/.pgdata"
+  if [ "$(id -u)" = 0 ]; then
+    chown postgres "$top/.pgdata"
+    # The server runs as postgres, which must be able to reach the checkout's folder.
+    d=$top; while [ "$d" != / ]; do runuser -u postgres -- test -x "$d" || chmod o+x "$d"; d=$(dirname "$d"); done
+  fi
   as_pg "$bin/initdb" -D "$top/.pgdata" -U postgres --auth=trust >/dev/null
 fi
 as_pg "$bin/pg_ctl" -D "$top/.pgdata" status >/dev/null 2>&1 ||

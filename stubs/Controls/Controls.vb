@@ -130,30 +130,11 @@ Namespace Microsoft.Dynamics.SL.Controls
 
     ''' <summary>A text field that holds a number or a date; its value is the buffer's, as text.</summary>
     Public Class DSLNumber
-        Inherits TextBox
-        Implements IDSLField
-        Public Event ChkEvent As ChkEventHandler
-        Public Property FieldName As String = "" Implements IDSLField.FieldName
-        Public Property Level As String = "" Implements IDSLField.Level
-        Public Property PV As String = "" Implements IDSLField.PV
-        Public Property [Default] As String = "" Implements IDSLField.Default
-        Public Property Blankerr As Boolean Implements IDSLField.Blankerr
-        Public Property Heading As String = ""
+        Inherits DSLMaskedText
         Public Property DecimalPlaces As Integer
-        Public Property Max As Double
-        Public Property Min As Double
+        Public Property [Max] As Double
+        Public Property [Min] As Double
         Public Property SpinIncrement As Short
-        Public Property Value As String Implements IDSLField.Value
-            Get
-                Return Text
-            End Get
-            Set(v As String)
-                Text = v
-            End Set
-        End Property
-        Public Sub RaiseChk(ByRef chk As String, ByRef ret As Short) Implements IDSLField.RaiseChk
-            RaiseEvent ChkEvent(chk, ret)
-        End Sub
     End Class
 
     Public Class DSLInteger

@@ -348,7 +348,11 @@ Namespace Solomon.Kernel
             Try
                 Db.BeginTran()
                 For Each l As Integer In changed
-                    If Grids.OfLevel(l) IsNot Nothing Then Grids.Write(Grids.OfLevel(l)) Else Db.WriteRow(WriteTable(l), HeaderBuffer(l).B, "U")
+                    If Grids.OfLevel(l) IsNot Nothing Then
+                        Grids.Write(Grids.OfLevel(l))
+                    ElseIf WriteTable(l) IsNot Nothing Then
+                        Db.WriteRow(WriteTable(l), HeaderBuffer(l).B, "U")
+                    End If
                 Next
                 Db.EndTran(True)
             Catch ex As Exception

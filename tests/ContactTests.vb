@@ -77,6 +77,23 @@ Public Class ContactTests
     End Sub
 
     <Fact>
+    Public Sub CancelReloadsTheContactAndDeleteRemovesItOnYes()
+        Rows("insert into xnotecontact (custid, contactid, addresstype, addrid, name) values ('C003', 'GONE', 'SI', 'A002', 'Regional') returning 1")
+        Dim form As XC16500.Form1 = NewContact("GONE", "C003")
+        Type(form, "cName", "Changed")
+        Press(form, "Cancel")
+        Assert.Equal("Regional", Value(form, "cName"))
+        Press(form, "Delete")
+        Answer("No")
+        Assert.NotNull(Scalar("select name from xnotecontact where contactid = 'GONE'"))
+        Press(form, "Delete")
+        Answer("Yes")
+        Assert.Null(Scalar("select name from xnotecontact where contactid = 'GONE'"))
+        Assert.Equal("", Value(form, "cName"))
+        Close(form)
+    End Sub
+
+    <Fact>
     Public Sub AddButtonOpensTheHostScreenForTheType()
         Dim log As String = HostFolder() & "calls.log"
         IO.File.Delete(log)

@@ -145,8 +145,12 @@ Public Module Ui
         Return Run(Function() c.Text)
     End Function
 
-    ''' <summary>Presses a button of the screen's toolbar.</summary>
-    Public Sub Press(form As Form, button As String)
+    ''' <summary>Presses a button of the screen's toolbar, from the given field when one is named.</summary>
+    Public Sub Press(form As Form, button As String, Optional from As String = Nothing)
+        If from IsNot Nothing Then
+            Dim c As Control = Field(form, from)
+            Run(Sub() c.Focus())
+        End If
         Post(Sub() form.Controls.OfType(Of ToolStrip).First(Function(t) t.Name = "Toolbar").Items(button).PerformClick())
         Settle()
     End Sub

@@ -25,6 +25,23 @@ Public Class UserListTests
     End Sub
 
     <Fact>
+    Public Sub ASaveThatFailsWritesNoLineAndNewIsOffForTheUser()
+        Rows("insert into customer (custid, name) values ('C009', 'A customer whose name is much too long') returning 1")
+        Dim form As XC16700.Form1 = Open(Of XC16700.Form1)()
+        Type(form, "cUserID", "JSMITH")
+        Press(form, "New", "cUserID")
+        Assert.Equal("JSMITH", Value(form, "cUserID"))
+        Line(form, "SAFGrid1", 0)
+        Type(form, "cCustID", "C003")
+        Line(form, "SAFGrid1", 1)
+        Type(form, "cCustID", "C009")
+        Press(form, "Save")
+        Assert.Contains("too long", Answer("OK"))
+        Assert.Null(Scalar("select custid from xusercustlist where userid = 'JSMITH' and custid in ('C003', 'C009')"))
+        Close(form)
+    End Sub
+
+    <Fact>
     Public Sub AFourthCustomerIsRefusedWhileUnregistered()
         GiveCustomers("MBROWN", "C001", "C002", "C003")
         Dim form As XC16700.Form1 = Open(Of XC16700.Form1)()

@@ -20,7 +20,8 @@ Namespace Solomon.Kernel
 
         Public bpes As New PES
         Public serr1, serr2, serr3, serr6 As Short
-        Public c1 As Short = 101, c2 As Short = 102, c12 As Short = 112
+        ' The predefined cursors; SqlCursorEx hands out positive numbers.
+        Public c1 As Short = -1, c2 As Short = -2, c12 As Short = -3
         Public ReadOnly PNULL As Object = Nothing
         Public ReadOnly CNULL As Object = Nothing
         Public Const NULLDATE As Integer = 19000101
@@ -228,6 +229,13 @@ Namespace Solomon.Kernel
 
         Public Sub MDisplay(h As Short)
             Grids.Display(Grids.Arrays(h))
+        End Sub
+
+        ''' <summary>A column property of a field shown in a grid; "visible" shows or hides its column.</summary>
+        Public Sub MSetProp(ctrl As Control, propName As String, value As Object)
+            For Each a As MemArray In Grids.Arrays.Values.Where(Function(x) x.Grid IsNot Nothing AndAlso x.Grid.Columns.Contains(ctrl.Name))
+                If propName.Equals("visible", StringComparison.OrdinalIgnoreCase) Then a.Grid.Columns(ctrl.Name).Visible = CBool(value)
+            Next
         End Sub
 
         Public Sub MSetLineStatus(h As Short, status As Short)

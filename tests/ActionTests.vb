@@ -14,6 +14,8 @@ Public Class ActionTests
         Assert.Equal("EMAIL", Value(form, "cACTIONID"))
         Assert.Equal("JSMITH", Lines(form, "Spread2")(0)(0))
         Assert.Equal("Jane Smith", Value(form, "cUserName"))
+        Press(form, "Last", "Spread1")
+        Assert.Equal("OLDCALL", Value(form, "cACTIONID"))
         Close(form)
     End Sub
 

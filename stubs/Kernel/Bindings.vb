@@ -417,8 +417,14 @@ Namespace Solomon.Kernel
             End If
         End Sub
 
-        ''' <summary>First, Previous, Next, Last through the rows that the level's last key field lists.</summary>
+        ''' <summary>First, Previous, Next, Last: through a grid's lines, or the rows that a header level's last key field lists.</summary>
         Private Sub Move(level As Integer, button As String)
+            Dim grid As MemArray = Grids.OfLevel(level)
+            If grid IsNot Nothing Then
+                Dim last As Integer = Math.Max(grid.Rows.Count - 1, 0)
+                Grids.Entered(grid, If(button = "First", 0, If(button = "Last", last, If(button = "Next", Math.Min(grid.Current + 1, last), Math.Max(grid.Current - 1, 0)))))
+                Return
+            End If
             Dim key As IDSLField = LastKey(level)
             If key Is Nothing Then Return
             Dim buf As Buffer = BufferOf(key)

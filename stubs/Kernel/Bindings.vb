@@ -86,7 +86,7 @@ Namespace Solomon.Kernel
             Return path
         End Function
 
-        Private Function Parse(fieldName As String) As String()
+        Public Function Parse(fieldName As String) As String()
             Dim m As Match = Quoted.Match(If(fieldName, ""))
             If Not m.Success OrElse Not m.Groups(1).Value.Contains(".") Then Return Nothing
             Return m.Groups(1).Value.Split("."c)
@@ -115,7 +115,7 @@ Namespace Solomon.Kernel
         End Function
 
         Public Function Text(f As IDSLField) As String
-            Return FieldText(Parse(f.FieldName)(0) & "." & Parse(f.FieldName)(1))
+            Return FieldText(String.Join(".", Parse(f.FieldName)))
         End Function
 
         Public Sub Store(f As IDSLField, value As String)

@@ -133,7 +133,7 @@ Namespace Solomon.Kernel
 
         Private Function CellText(a As MemArray, r As MemRow, f As IDSLField) As Object
             Dim i As Integer = a.Bufs.IndexOf(Bindings.BufferOf(f).B)
-            Dim p As Reflection.PropertyInfo = Bindings.PropertyOf(r.Values(i), f.FieldName.Split(""""c)(1).Split("."c)(1))
+            Dim p As Reflection.PropertyInfo = Bindings.PropertyOf(r.Values(i), Bindings.Parse(f.FieldName)(1))
             Return If(p Is Nothing, "", CStr(p.GetValue(r.Values(i))).TrimEnd())
         End Function
 

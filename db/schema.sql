@@ -267,6 +267,44 @@ create table xuserlists (
   primary key (userid, listid)
 );
 
+create table XCollectorNotes (
+  actiondesc    varchar(60) NOT NULL DEFAULT '',
+  actionid      varchar(10) NOT NULL DEFAULT '',
+  actionstatus  varchar(1) NOT NULL DEFAULT '',
+  actiontype    varchar(2) NOT NULL DEFAULT '',
+  contactid     varchar(10) NOT NULL DEFAULT '',
+  crtd_datetime integer NOT NULL DEFAULT 0,
+  crtd_prog     varchar(8) NOT NULL DEFAULT '',
+  crtd_user     varchar(10) NOT NULL DEFAULT '',
+  custid        varchar(15) NOT NULL DEFAULT '',
+  lupd_datetime integer NOT NULL DEFAULT 0,
+  lupd_prog     varchar(8) NOT NULL DEFAULT '',
+  lupd_user     varchar(10) NOT NULL DEFAULT '',
+  nextactiondte integer NOT NULL DEFAULT 0,
+  notelinenbr   varchar(10) NOT NULL DEFAULT '',
+  notetext1     varchar(255) NOT NULL DEFAULT '',
+  notetext2     varchar(255) NOT NULL DEFAULT '',
+  notetext3     varchar(255) NOT NULL DEFAULT '',
+  notetext4     varchar(255) NOT NULL DEFAULT '',
+  notetext5     varchar(255) NOT NULL DEFAULT '',
+  notetext6     varchar(255) NOT NULL DEFAULT '',
+  notetext7     varchar(255) NOT NULL DEFAULT '',
+  notetext8     varchar(255) NOT NULL DEFAULT '',
+  refnbr        varchar(10) NOT NULL DEFAULT '',
+  status        varchar(1) NOT NULL DEFAULT '',
+  user1         varchar(30) NOT NULL DEFAULT '',
+  user10        integer NOT NULL DEFAULT 0,
+  user2         varchar(30) NOT NULL DEFAULT '',
+  user3         varchar(30) NOT NULL DEFAULT '',
+  user4         varchar(30) NOT NULL DEFAULT '',
+  user5         double precision NOT NULL DEFAULT 0,
+  user6         double precision NOT NULL DEFAULT 0,
+  user7         varchar(10) NOT NULL DEFAULT '',
+  user8         varchar(10) NOT NULL DEFAULT '',
+  user9         integer NOT NULL DEFAULT 0,
+  primary key (custid, notelinenbr)
+);
+
 create function XARCOLPALSETUP_All() returns setof XARCOLPALSETUP language sql as $$
   select * from XARCOLPALSETUP order by crtd_prog
 $$;
@@ -310,6 +348,30 @@ create function XLoad_All_Custs(varchar, varchar, varchar) returns void language
          to_char(current_date, 'YYYYMMDD')::integer, $2, $3, $1
   from Customer c
   where not exists (select 1 from XUserCustList u where u.userid = $1 and u.custid = c.custid);
+$$;
+
+-- The customer's balances summed over all companies, and the number of balance rows.
+create function XARBalSum_Custid(varchar)
+returns table (agebal00 float8, agebal01 float8, agebal02 float8, agebal03 float8, agebal04 float8, currbal float8,
+               avgdaystopay float8, recordcount integer) language sql as $$
+  select sum(agebal00), sum(agebal01), sum(agebal02), sum(agebal03), sum(agebal04), sum(currbal), sum(avgdaytopay),
+         count(*)::integer
+  from AR_Balances where custid = $1
+$$;
+
+-- A new open note of the customer, numbered after the customer's last note: customer, user,
+-- document, contact, note text in eight pieces, action, action type, description, next action
+-- date and action status.
+create function XCollector_Insert_Notes(varchar, varchar, varchar, varchar, varchar, varchar, varchar, varchar,
+                                        varchar, varchar, varchar, varchar, varchar, varchar, varchar, varchar, varchar)
+returns void language sql as $$
+  insert into XCollectorNotes (custid, crtd_user, lupd_user, refnbr, contactid, notetext1, notetext2, notetext3, notetext4,
+                               notetext5, notetext6, notetext7, notetext8, actionid, actiontype, actiondesc,
+                               nextactiondte, actionstatus, status, notelinenbr, crtd_datetime, lupd_datetime)
+  select $1, $2, $2, $3, $4, $5, $6, $7, $8, $9, $10, $11, $12, $13, $14, $15, $16::integer, $17, 'O',
+         (coalesce(max(notelinenbr::integer), 0) + 1)::varchar, to_char(current_date, 'YYYYMMDD')::integer,
+         to_char(current_date, 'YYYYMMDD')::integer
+  from XCollectorNotes where custid = $1;
 $$;
 
 -- The data fields a template line can name, by target.

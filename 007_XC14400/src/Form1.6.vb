@@ -48,7 +48,7 @@ Partial Friend Class Form1
                         If Trim(bBatch.JrnlType) = "AR" Then
                             ' An AR batch created by a program starting with SN or SD goes to the
                             ' service report. For example, Crtd_Prog "SN..." gives JrnlType "SN".
-                            tmpRelease = Left(bBatch.Crtd_Prog, 2)
+                            tmpRelease = Microsoft.VisualBasic.Left(bBatch.Crtd_Prog, 2)
                             If tmpRelease = "SN" Then
                                 bInvoiceList.JrnlType = "SN"
                             ElseIf tmpRelease = "SD" Then

@@ -30,6 +30,7 @@ Namespace Solomon.Kernel
         Public ReadOnly Updates As New List(Of DSLUpdate)
         Public Fields As New List(Of IDSLField)
         Public Form As Form
+        Public ReadOnly SubForms As New List(Of Form)
         Public Update As DSLUpdate
         Private ReadOnly Shown As New Dictionary(Of IDSLField, String)
         Private ReadOnly LevelStatus As New Dictionary(Of Integer, Short)
@@ -63,7 +64,7 @@ Namespace Solomon.Kernel
         Public Sub Init()
             Update = Updates.LastOrDefault(Function(u) Not u.IsDisposed)
             Form = Update.FindForm()
-            Fields = (From c In AllControls(Form) Where TypeOf c Is IDSLField AndAlso Bound(DirectCast(c, IDSLField))
+            Fields = (From c In SubForms.Prepend(Form).SelectMany(AddressOf AllControls) Where TypeOf c Is IDSLField AndAlso Bound(DirectCast(c, IDSLField))
                       Order By TabPath(c) Select DirectCast(c, IDSLField)).ToList()
             For Each f As IDSLField In Fields
                 AddHandler DirectCast(f, Control).Validating, AddressOf OnValidating

@@ -57,6 +57,8 @@ Namespace Solomon.Kernel
         End Sub
 
         Public Sub ScreenExit(a As String, b As String)
+            Bindings.SubForms.ForEach(Sub(f) f.Dispose())
+            Bindings.SubForms.Clear()
             Db.Reset()
         End Sub
 
@@ -301,6 +303,31 @@ Namespace Solomon.Kernel
             ctrl.Focus()
         End Sub
 
+        ''' <summary>Sets a property of a control (first and last are the same control at every call).</summary>
+        Public Sub SetProps(form As Form, firstCtrl As Control, lastCtrl As Control, propName As String, value As Object)
+            CallByName(firstCtrl, propName, CallType.Let, value)
+        End Sub
+
+        ''' <summary>Sets a bound field's value as if it were typed; 0 when its check takes it.</summary>
+        Public Function SetObjectValue(ctrl As Control, value As String) As Short
+            Return If(Bindings.Check(DirectCast(ctrl, IDSLField), value), 0S, 1S)
+        End Function
+
+        '---- sub-forms
+
+        ''' <summary>Loads a sub-form of the screen: ScreenInit binds its fields too, ScreenExit unloads it.</summary>
+        Public Sub LoadForm(frm As Form)
+            Bindings.SubForms.Add(frm)
+        End Sub
+
+        Public Sub DispForm(frm As Form, modal As Boolean)
+            If modal Then frm.ShowDialog() Else frm.Show()
+        End Sub
+
+        Public Sub HideForm(frm As Form)
+            frm.Hide()
+        End Sub
+
         '---- messages
 
         ''' <summary>A modal message box with MsgBox-style flags; MessResponse gives the button pressed.</summary>
@@ -312,6 +339,11 @@ Namespace Solomon.Kernel
         Public Function MessResponse() As Short
             Return LastResponse
         End Function
+
+        ''' <summary>The host's process status window: the stand-in shows a message's text in the status bar.</summary>
+        Public Sub Status(op As Short, n As Integer, msg As String, mode As Short)
+            If msg <> "" Then Bindings.StatusText(msg)
+        End Sub
 
         Public Sub SetStatusBarText(text As String, s2 As String)
             Bindings.StatusText(text)

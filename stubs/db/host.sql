@@ -388,6 +388,19 @@ create table Registration (
   primary key (customerid)
 );
 
+create table AR_Balances (
+  agebal00    double precision NOT NULL DEFAULT 0,
+  agebal01    double precision NOT NULL DEFAULT 0,
+  agebal02    double precision NOT NULL DEFAULT 0,
+  agebal03    double precision NOT NULL DEFAULT 0,
+  agebal04    double precision NOT NULL DEFAULT 0,
+  avgdaytopay double precision NOT NULL DEFAULT 0,
+  cpnyid      varchar(10) NOT NULL DEFAULT '',
+  currbal     double precision NOT NULL DEFAULT 0,
+  custid      varchar(15) NOT NULL DEFAULT '',
+  primary key (custid, cpnyid)
+);
+
 create function Customer_All(varchar) returns setof Customer language sql as $$
   select * from Customer where custid like $1 order by custid
 $$;

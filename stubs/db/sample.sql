@@ -55,3 +55,10 @@ insert into XAction (actionid, actiondesc, actionstatus, actiontype, nextcotactn
 
 insert into XARCOLPALSETUP (crtd_datetime, crtd_prog, crtd_user, defaddaction, deffilepath) values
   (20260101, 'XC14700', 'SYSADMIN', 'CALL', '');
+
+insert into AR_Balances (custid, cpnyid, currbal, agebal00, agebal01, agebal02, agebal03, agebal04, avgdaytopay) values
+  ('C001', '0010', 500, 1200, 800, 300, 0, 0, 35),
+  ('C001', '0020', 250, 100, 0, 0, 0, 0, 21),
+  ('C002', '0010', 0, 0, 0, 0, 450, 150, 62),
+  ('C003', '0010', 1000, 300, 0, 0, 0, 0, 15),
+  ('C005', '0010', 0, 0, 0, 0, 0, 900, 120);

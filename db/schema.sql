@@ -267,6 +267,28 @@ create table xuserlists (
   primary key (userid, listid)
 );
 
+create table xuserlistdet (
+  crtd_datetime integer NOT NULL DEFAULT 0,
+  crtd_prog     varchar(8) NOT NULL DEFAULT '',
+  crtd_user     varchar(10) NOT NULL DEFAULT '',
+  custid        varchar(15) NOT NULL DEFAULT '',
+  listid        varchar(15) NOT NULL DEFAULT '',
+  lupd_datetime integer NOT NULL DEFAULT 0,
+  lupd_prog     varchar(8) NOT NULL DEFAULT '',
+  lupd_user     varchar(10) NOT NULL DEFAULT '',
+  user1         integer NOT NULL DEFAULT 0,
+  user2         varchar(10) NOT NULL DEFAULT '',
+  user3         integer NOT NULL DEFAULT 0,
+  user4         varchar(30) NOT NULL DEFAULT '',
+  user5         varchar(30) NOT NULL DEFAULT '',
+  user6         smallint NOT NULL DEFAULT 0,
+  user7         integer NOT NULL DEFAULT 0,
+  user8         double precision NOT NULL DEFAULT 0,
+  user9         double precision NOT NULL DEFAULT 0,
+  userid        varchar(47) NOT NULL DEFAULT '',
+  primary key (userid, listid, custid)
+);
+
 create table XCollectorNotes (
   actiondesc    varchar(60) NOT NULL DEFAULT '',
   actionid      varchar(10) NOT NULL DEFAULT '',
@@ -348,6 +370,47 @@ create function XLoad_All_Custs(varchar, varchar, varchar) returns void language
          to_char(current_date, 'YYYYMMDD')::integer, $2, $3, $1
   from Customer c
   where not exists (select 1 from XUserCustList u where u.userid = $1 and u.custid = c.custid);
+$$;
+
+-- A user's lists, and the customers on one of them.
+create function xuserlists_all(varchar, varchar) returns setof xuserlists language sql as $$
+  select * from xuserlists where userid = $1 and listid like $2 order by listid
+$$;
+
+create function xuserlist_details(varchar, varchar) returns setof xuserlistdet language sql as $$
+  select * from xuserlistdet where userid = $1 and listid = $2 order by custid
+$$;
+
+-- The lines of a list for its grid: each xuserlistdet row followed by its customer's row.
+create view xUserListDet_Customer (d_crtd_datetime, d_crtd_prog, d_crtd_user, d_custid, d_listid, d_lupd_datetime,
+                                   d_lupd_prog, d_lupd_user, d_user1, d_user2, d_user3, d_user4, d_user5, d_user6,
+                                   d_user7, d_user8, d_user9, d_userid) as
+  select d.*, c.* from xuserlistdet d join Customer c on c.custid = d.custid;
+
+create function xUserListDet_Cust(varchar, varchar, varchar) returns setof xUserListDet_Customer language sql as $$
+  select * from xUserListDet_Customer where d_userid = $1 and d_listid = $2 and d_custid like $3 order by d_custid
+$$;
+
+-- Adds a customer to a user's list (customer, user, list) unless it is on it already.
+create function xAddCustToList(varchar, varchar, varchar) returns void language sql as $$
+  insert into xuserlistdet (crtd_datetime, crtd_user, custid, listid, lupd_datetime, lupd_user, userid)
+  select to_char(current_date, 'YYYYMMDD')::integer, $2, custid, $3, to_char(current_date, 'YYYYMMDD')::integer, $2, $2
+  from Customer where custid = $1
+  on conflict do nothing
+$$;
+
+-- Removes the customers like the first value from a user's list.
+create function xRemoveCustFromList(varchar, varchar, varchar) returns void language sql as $$
+  delete from xuserlistdet where custid like $1 and userid = $2 and listid = $3
+$$;
+
+-- The letter (DO) and e-mail (EM) templates that can go to a customer.
+create function xtempl_cust(varchar) returns setof xtempl language sql as $$
+  select * from xtempl where templtype = 'DO' and templid like $1 order by templid
+$$;
+
+create function xtempl_cust_email(varchar) returns setof xtempl language sql as $$
+  select * from xtempl where templtype = 'EM' and templid like $1 order by templid
 $$;
 
 -- The customer's balances summed over all companies, and the number of balance rows.

@@ -123,7 +123,10 @@ Public Module Ui
         Return Run(Function() form.Controls.Find(name, True)(0))
     End Function
 
-    ''' <summary>Types into a field and leaves it; a message box that this opens stays open.</summary>
+    ''' <summary>
+    ''' Types into a field and leaves it (a combo takes the item of that text, a check box "1" or
+    ''' "0", an option button is chosen); a message box that this opens stays open.
+    ''' </summary>
     Public Sub Type(form As Form, name As String, text As String)
         Dim c As Control = Field(form, name)
         Run(Sub()
@@ -132,6 +135,10 @@ Public Module Ui
                 If TypeOf c Is ComboBox Then
                     Dim combo As ComboBox = DirectCast(c, ComboBox)
                     combo.SelectedIndex = combo.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString = text)
+                ElseIf TypeOf c Is CheckBox Then
+                    DirectCast(c, CheckBox).Checked = (text = "1")
+                ElseIf TypeOf c Is RadioButton Then
+                    DirectCast(c, RadioButton).Checked = True
                 Else
                     c.Text = text
                 End If

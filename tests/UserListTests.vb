@@ -90,7 +90,7 @@ Public Class UserListTests
         Type(form, "cCustID", "L2")
         Type(form, "cListName", "Second")
         Press(form, "Save")
-        Assert.Equal({({"L1", "Renamed", "XC26600"}), ({"L2", "Second", "XC26600"})}, Rows("select listid, listname, lupd_prog from xuserlists where userid = 'SYSADMIN' order by listid"))
+        Assert.Equal({({"L1", "Renamed", "XC26600"}), ({"L2", "Second", "XC26600"})}, Rows("select listid, listname, lupd_prog from xuserlists where userid = 'SYSADMIN' and listid in ('L1', 'L2') order by listid"))
         Close(form)
     End Sub
 

@@ -802,6 +802,10 @@ BookmarkError:
         VBTools.SqlCursorEx(Globals_Renamed.CSR_USERREC, 16655, "CSR_USERREC", "CSR_USERREC", "CSR_USERREC")
         VBTools.SqlCursorEx(Globals_Renamed.cXuserlists, 15, "CXUSERLISTS", "XUSERLISTS", "XUSERLISTS")
         VBTools.SqlCursorEx(Globals_Renamed.CSR_XUSERCUSTLIST, 271, "csr_xusercustlist", "xusercustlist", "xusercustlist")
+        VBTools.SqlCursorEx(Globals_Renamed.CSR_XUSERLISTDET, 15, "CSR_XUSERLISTDET", "xUserListDet", "xUserListDet")
+        VBTools.SqlCursorEx(Globals_Renamed.CSR_XTEMPL, 15, "CSR_XTEMPL", "xtempl", "xtempl")
+        VBTools.SqlCursorEx(Globals_Renamed.CSR_XTEMPLD, 15, "CSR_XTEMPLD", "xtempld", "xtempld")
+        VBTools.SqlCursorEx(Globals_Renamed.CSR_XCOLLECTORNOTES, 15, "CSR_XCOLLECTORNOTES", "XCollectorNotes", "XCollectorNotes")
         InitRptFormat()
         VBTools.ScreenInit()
 

@@ -202,6 +202,12 @@ Namespace Microsoft.Dynamics.SL.Controls
         Public Sub RaiseChk(ByRef chk As String, ByRef ret As Short) Implements IDSLField.RaiseChk
             RaiseEvent ChkEvent(chk, ret)
         End Sub
+        ''' <summary>Choosing a button of the group checks the group's field at once.</summary>
+        Protected Overrides Sub OnCheckedChanged(e As EventArgs)
+            MyBase.OnCheckedChanged(e)
+            Dim owner As DSLOption = Group().FirstOrDefault(Function(o) o.FieldName <> "")
+            If Checked AndAlso owner IsNot Nothing Then owner.OnValidating(New CancelEventArgs)
+        End Sub
     End Class
 
     ''' <summary>

@@ -183,6 +183,8 @@ Namespace Solomon.Kernel
             If Not fetchesRecord AndAlso value.Trim <> "" AndAlso Nav(f.PV) IsNot Nothing Then ret = NavFetch(f.PV, value, Nothing)
             Dim chk As String = value
             f.RaiseChk(chk, ret)
+            ' The field's check may have added the record that its PV did not find.
+            If ret = 9 AndAlso Not fetchesRecord AndAlso Nav(f.PV) IsNot Nothing AndAlso NavFetch(f.PV, chk, Nothing) = 0 Then ret = 0
             If ret <> 0 Then
                 If ret <> 32000 Then MessBox("The value '" & chk.Trim & "' is not valid for this field.", 48, title)
                 Return False

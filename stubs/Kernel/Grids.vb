@@ -170,10 +170,13 @@ Namespace Solomon.Kernel
             a.Deleted.Clear()
             For Each row As Object() In rows
                 Dim r As New MemRow With {.Status = 4}
+                Dim at As Integer = 0
                 For Each b As SolomonDataObject In a.Bufs
                     r.Values.Add(Blank(b))
+                    ' A row holds its buffers one after the other.
+                    r.Values.Last().FillFrom(row.Skip(at).ToArray())
+                    at += r.Values.Last().ColumnValues().Count
                 Next
-                r.Values(0).FillFrom(row)
                 a.Rows.Add(r)
             Next
             a.Current = 0

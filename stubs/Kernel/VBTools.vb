@@ -157,6 +157,8 @@ Namespace Solomon.Kernel
         Public Function DetailSetupExtend(grid As DSLGrid, extraBuf As SolomonDataObject) As Short
             Dim a As MemArray = Grids.OfGrid(grid)
             a.Bufs.Add(extraBuf)
+            ' Its fields are columns of the grid's level.
+            Bindings.Buffers.Values.Where(Function(b) b.B Is extraBuf).ToList().ForEach(Sub(b) b.Level = CShort(a.Level))
             For Each r As MemRow In a.Rows
                 r.Values.Add(CType(Activator.CreateInstance(extraBuf.GetType), SolomonDataObject))
             Next

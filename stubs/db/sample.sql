@@ -62,3 +62,12 @@ insert into AR_Balances (custid, cpnyid, currbal, agebal00, agebal01, agebal02, 
   ('C002', '0010', 0, 0, 0, 0, 450, 150, 62),
   ('C003', '0010', 1000, 300, 0, 0, 0, 0, 15),
   ('C005', '0010', 0, 0, 0, 0, 0, 900, 120);
+
+insert into xuserlists (userid, listid, listname) values
+  ('SYSADMIN', 'OVERDUE', 'Overdue accounts'),
+  ('JSMITH', 'CALLS', 'Calls this week');
+
+insert into xuserlistdet (userid, listid, custid) values
+  ('SYSADMIN', 'OVERDUE', 'C002'),
+  ('SYSADMIN', 'OVERDUE', 'C005'),
+  ('JSMITH', 'CALLS', 'C001');

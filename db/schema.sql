@@ -374,6 +374,60 @@ returns void language sql as $$
   from XCollectorNotes where custid = $1;
 $$;
 
+-- The customer's documents as the collections screen shows them: open ones (O) or all, without
+-- payments and credit memos unless applications are included, sorted by reference (R), balance
+-- (B), document date (D) or project (P), and filtered when a document field, a comparison and a
+-- value are given (USER7 and USER8 are dates, typed as MM/DD/YYYY).
+create function XARDoc_CustID(custid varchar, docopt varchar, includeapps varchar, sortby varchar,
+                              docfield varchar, compare varchar, val varchar) returns setof ARDoc language plpgsql as $$
+declare
+  col text := (select attname from pg_attribute where attrelid = 'ardoc'::regclass and attnum > 0 and attname = lower(docfield));
+  typ text := (select format_type(atttypid, null) from pg_attribute where attrelid = 'ardoc'::regclass and attname = col);
+begin
+  return query execute 'select * from ARDoc where custid = $1 and ($2 <> ''O'' or opendoc = 1)'
+    || ' and ($3 = ''1'' or doctype not in (''PA'', ''PP'', ''CM''))'
+    || case when col is null or val = '' or compare not in ('=', '<', '>', '<>', 'Like') then ''
+            when compare = 'Like' then format(' and %I::text like $4', col)
+            when col in ('user7', 'user8') then format(' and %I %s to_char(to_date($4, ''MM/DD/YYYY''), ''YYYYMMDD'')::integer', col, compare)
+            else format(' and %I %s cast($4 as %s)', col, compare, typ) end
+    || ' order by ' || case sortby when 'B' then 'docbal' when 'D' then 'docdate' when 'P' then 'projectid' else 'refnbr' end
+    || ', refnbr' using custid, docopt, includeapps, val;
+end $$;
+
+-- The customer's notes, newest first: open ones (O), all (%), or those of one document (R).
+create function XCollectorNotes_Status(varchar, varchar, varchar, varchar) returns setof XCollectorNotes language sql as $$
+  select * from XCollectorNotes
+  where custid = $1 and notelinenbr like $4 and case $2 when 'O' then status = 'O' when 'R' then refnbr = $3 else true end
+  order by notelinenbr::integer desc
+$$;
+
+-- The notes of one of the customer's documents, newest first.
+create function XCollectorNotes_RefNbr(varchar, varchar) returns setof XCollectorNotes language sql as $$
+  select * from XCollectorNotes where custid = $1 and refnbr = $2 order by notelinenbr::integer desc
+$$;
+
+-- The open actions of the customers on each user's list, with the user and the number of users
+-- the customer is listed for.
+create view XWorkList as
+  select n.*, u.userid::char(47) as grplastuser,
+         (select count(*) from XUserCustList c where c.custid = n.custid)::integer as grpcountofusers
+  from XCollectorNotes n join XUserCustList u on u.custid = n.custid
+  where n.actionstatus = 'O';
+
+-- A user's work list: the actions due by today, or all open ones when the second value is 1.
+create function XWORKLISTfp1(varchar, varchar) returns setof XWorkList language sql as $$
+  select * from XWorkList
+  where grplastuser = $1 and ($2 = '1' or nextactiondte <= to_char(current_date, 'YYYYMMDD')::integer)
+  order by nextactiondte, custid, notelinenbr
+$$;
+
+-- Every user's work list, one line an action; the screen fills in the users the customer is listed for.
+create function XWORKLISTfp1_all(varchar) returns setof XWorkList language sql as $$
+  select n.*, ''::char(47), 0 from XCollectorNotes n
+  where n.actionstatus = 'O' and ($1 = '1' or n.nextactiondte <= to_char(current_date, 'YYYYMMDD')::integer)
+  order by nextactiondte, custid, notelinenbr
+$$;
+
 -- The data fields a template line can name, by target.
 insert into xDocFields (target, datafield, descr) values
   ('%', 'ATTN', 'Contact attention'),

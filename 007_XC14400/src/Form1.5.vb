@@ -52,6 +52,9 @@ Partial Friend Class Form1
         SqlCursorEx(CSR_SOAddress, 271, "CSR_SOAddress", "SOAddress", "SOAddress")
         SqlCursorEx(CSR_CustContact, 271, "CSR_CustContact", "CustContact", "CustContact")
         SqlCursorEx(CSR_XSIAddrEXT, 271, "CSR_XSIAddrExt", "XSIAddrExt", "XSIAddrExt")
+        SqlCursorEx(CSR_XCUSTEXT, 271, "CSR_XCUSTEXT", "XCustExt", "XCustExt")
+        SqlCursorEx(CSR_XTEMPL, 271, "CSR_XTEMPL", "XTEMPL", "XTEMPL")
+        SqlCursorEx(CSR_XTEMPLD, 271, "CSR_XTEMPLD", "XTEMPLD", "XTEMPLD")
         SqlCursorEx(CSR_XCOLLECTORNOTES3, 271, "CSR_XCOLLECTORNOTES3", "XCOLLECTORNOTES", "XCOLLECTORNOTES")
         SqlCursorEx(CSR_USERREC, 16655, "CSR_USERREC", "CSR_USERREC", "CSR_USERREC")
         SqlCursorEx(CSR_ReportFormat, 16655, "CSR_ReportFormat", "CSR_ReportFormat", "CSR_ReportFormat")
@@ -61,6 +64,9 @@ Partial Friend Class Form1
         ScreenInit()
 
         bRegistered = RegObj.IsModuleRegistered(RegObj.GetARPalName())
+        If Not bRegistered Then
+            RegObj.DisplayNagMsg("AR Collections Manager")
+        End If
 
         'initializes variable in bUnbound 
         bUnbound.NoteOpt = "O"

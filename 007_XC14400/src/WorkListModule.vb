@@ -11,6 +11,7 @@ Module WorkListModule
         Dim assignmentRec As New xWorkListExt
         Dim cursor As Short
         Dim sqlstmt As String
+        SqlCursorEx(cursor, 271, "cursor", "XUSERCUSTLIST", "")
 
         ' Doubling single quotes keeps an ID such as AB'C inside the string literal. The casts to
         ' char(47) and int match grpLastUser (width 47) and grpCountOfUsers (Integer). These

@@ -173,6 +173,11 @@ Namespace Microsoft.Dynamics.SL.Controls
         Public Sub RaiseChk(ByRef chk As String, ByRef ret As Short) Implements IDSLField.RaiseChk
             RaiseEvent ChkEvent(chk, ret)
         End Sub
+        ''' <summary>A click checks the new value at once; a refused one is put back.</summary>
+        Protected Overrides Sub OnClick(e As EventArgs)
+            MyBase.OnClick(e)
+            If Not Bindings.Changed(Me) Then Bindings.Show(Me)
+        End Sub
     End Class
 
     ''' <summary>An option button; the one that carries the FieldName holds the TrueText of the checked button of its group.</summary>
@@ -199,8 +204,20 @@ Namespace Microsoft.Dynamics.SL.Controls
                 Next
             End Set
         End Property
+        ''' <summary>The group's check raises the ChkEvent of the button chosen.</summary>
         Public Sub RaiseChk(ByRef chk As String, ByRef ret As Short) Implements IDSLField.RaiseChk
+            Dim code As String = chk.Trim
+            Dim chosen As DSLOption = If(Group().FirstOrDefault(Function(o) o.TrueText = code), Me)
+            chosen.RaiseOwnChk(chk, ret)
+        End Sub
+        Private Sub RaiseOwnChk(ByRef chk As String, ByRef ret As Short)
             RaiseEvent ChkEvent(chk, ret)
+        End Sub
+        ''' <summary>A click on any button of the group checks the group's field at once; a refused choice is put back.</summary>
+        Protected Overrides Sub OnClick(e As EventArgs)
+            MyBase.OnClick(e)
+            Dim field As DSLOption = Group().FirstOrDefault(Function(o) o.FieldName <> "")
+            If field IsNot Nothing AndAlso Not Bindings.Changed(field) Then Bindings.Show(field)
         End Sub
     End Class
 

@@ -161,14 +161,19 @@ Namespace Solomon.Kernel
         '---- checks
 
         Private Sub OnValidating(sender As Object, e As System.ComponentModel.CancelEventArgs)
-            Dim f As IDSLField = DirectCast(sender, IDSLField)
-            If Showing OrElse Not Shown.ContainsKey(f) OrElse f.Value = Shown(f) Then Return
-            e.Cancel = Not Check(f, f.Value)
+            e.Cancel = Not Changed(DirectCast(sender, IDSLField))
         End Sub
+
+        ''' <summary>A field left, or a check box or option button clicked: its check when the value changed; False when refused.</summary>
+        Public Function Changed(f As IDSLField) As Boolean
+            If Showing OrElse Not Shown.ContainsKey(f) OrElse f.Value = Shown(f) Then Return True
+            Return Check(f, f.Value)
+        End Function
 
         ''' <summary>
         ''' The check of a field left with a new value: Blankerr, the PV, the field's ChkEvent, then
-        ''' the value goes into the buffer; the level's last key field then fetches its record.
+        ''' the value goes into the buffer; the level's last key field then fetches its record (a key
+        ''' of a lookup buffer, level 15, is checked by its PV like any field).
         ''' </summary>
         Public Function Check(f As IDSLField, value As String) As Boolean
             Dim title As String = If(Form Is Nothing, "", Form.Text)
@@ -178,7 +183,7 @@ Namespace Solomon.Kernel
             End If
             Dim level As Integer = LevelOf(f)
             Dim grid As MemArray = Grids.OfLevel(level)
-            Dim fetchesRecord As Boolean = IsKey(f) AndAlso LastKey(level) Is f AndAlso grid Is Nothing
+            Dim fetchesRecord As Boolean = IsKey(f) AndAlso LastKey(level) Is f AndAlso grid Is Nothing AndAlso BufferOf(f).Level < 15
             Dim ret As Short = 0
             If Not fetchesRecord AndAlso value.Trim <> "" AndAlso Nav(f.PV) IsNot Nothing Then ret = NavFetch(f.PV, value, Nothing)
             Dim chk As String = value

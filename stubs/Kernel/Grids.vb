@@ -162,7 +162,7 @@ Namespace Solomon.Kernel
             Display(a)
         End Sub
 
-        ''' <summary>Reloads the grid's rows through its DBNav, header keys read now, its own key as a wildcard.</summary>
+        ''' <summary>Reloads the grid's rows through its DBNav, header keys read now, its own key as a wildcard; a row's columns fill its buffers in turn.</summary>
         Public Sub Load(grid As DSLGrid)
             Dim a As MemArray = OfGrid(grid)
             Dim rows As List(Of Object()) = Bindings.NavRows(grid.DBNav, Nothing)
@@ -170,10 +170,12 @@ Namespace Solomon.Kernel
             a.Deleted.Clear()
             For Each row As Object() In rows
                 Dim r As New MemRow With {.Status = 4}
+                Dim at As Integer = 0
                 For Each b As SolomonDataObject In a.Bufs
                     r.Values.Add(Blank(b))
+                    r.Values.Last.FillFrom(row.Skip(at).ToArray())
+                    at += r.Values.Last.ColumnValues().Count
                 Next
-                r.Values(0).FillFrom(row)
                 a.Rows.Add(r)
             Next
             a.Current = 0

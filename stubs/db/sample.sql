@@ -62,3 +62,38 @@ insert into AR_Balances (custid, cpnyid, currbal, agebal00, agebal01, agebal02, 
   ('C002', '0010', 0, 0, 0, 0, 450, 150, 62),
   ('C003', '0010', 1000, 300, 0, 0, 0, 0, 15),
   ('C005', '0010', 0, 0, 0, 0, 0, 900, 120);
+
+insert into ARDoc (custid, doctype, refnbr, cpnyid, batnbr, batseq, docdate, duedate, origdocamt, docbal, curyid,
+                   curyorigdocamt, curydocbal, opendoc, rlsed, projectid, custordnbr, user1, user3, user7, docdesc) values
+  ('C001', 'IN', '000101', '0010', '000011', 1, 20261101, 20261201, 1200, 1200, 'USD', 1200, 1200, 1, 1, 'P100', 'PO-7781', 'EAST', 10, 20261110, 'Supplies November'),
+  ('C001', 'IN', '000102', '0010', '000011', 2, 20260915, 20261015, 800, 800, 'USD', 800, 800, 1, 1, 'P200', 'PO-7702', 'WEST', 30, 20260920, 'Supplies September'),
+  ('C001', 'IN', '000103', '0010', '000008', 1, 20260710, 20260809, 450, 300, 'USD', 450, 300, 1, 1, 'P100', 'PO-7650', 'EAST', 20, 20260715, 'Supplies July'),
+  ('C001', 'IN', '000090', '0010', '000005', 1, 20260501, 20260531, 650, 0, 'USD', 650, 0, 0, 1, 'P200', 'PO-7500', 'WEST', 5, 20260505, 'Supplies May'),
+  ('C001', 'PA', '000500', '0010', '000012', 1, 20260620, 20260620, 800, 0, 'USD', 800, 0, 0, 1, '', '', '', 0, 0, 'Check 4411'),
+  ('C001', 'CM', '000601', '0010', '000013', 1, 20261105, 20261105, 150, 150, 'USD', 150, 150, 1, 1, '', '', '', 0, 0, 'Damaged goods'),
+  ('C001', 'IN', '000201', '0020', '000002', 1, 20261120, 20261220, 100, 100, 'CAD', 135, 135, 1, 1, '', 'PO-9001', '', 0, 0, 'Consulting'),
+  ('C002', 'IN', '000301', '0010', '000011', 3, 20260601, 20260701, 600, 600, 'USD', 600, 600, 1, 1, 'P300', '', '', 0, 0, 'Display stands'),
+  ('C003', 'IN', '000350', '0010', '000011', 4, 20261201, 20261231, 1300, 1300, 'USD', 1300, 1300, 1, 1, '', '', '', 0, 0, 'Wiring'),
+  ('C005', 'IN', '000401', '0010', '000003', 1, 20251101, 20251201, 900, 900, 'USD', 900, 900, 1, 1, '', '', '', 0, 0, 'Banquet');
+
+insert into PJProj (customer, project, project_desc, status_pa) values
+  ('C001', 'P100', 'Warehouse expansion', 'A'),
+  ('C001', 'P200', 'Store fit-out', 'A'),
+  ('C002', 'P300', 'Seasonal display', 'A');
+
+insert into XNoteContact (custid, contactid, addresstype, addrid, name, attn, phone) values
+  ('C001', 'BILLING', 'BT', '', 'Acme Accounts', 'Accounts Payable', '2175550102'),
+  ('C001', 'WAREHOUSE', 'ST', 'MAIN', 'Acme Warehouse', 'Dock Manager', '2175550111'),
+  ('C001', 'JCARTER', 'OM', 'JOHN', 'John Carter', 'John Carter', '2175550103'),
+  ('C001', 'COUNSEL', 'SI', 'A003', 'Legal Department', 'Rita Lane', '9375550921');
+
+insert into XCollectorNotes (custid, notelinenbr, refnbr, contactid, notetext1, status, actionid, actiontype, actiondesc,
+                             nextactiondte, actionstatus, crtd_user, crtd_datetime) values
+  ('C001', '1', '000103', '', 'July invoice short shipped; partial payment received.', 'C', '', '', '', 0, '', 'JSMITH', 20260820),
+  ('C001', '2', '000102', 'JCARTER', 'John Carter promised payment of the September invoice.', 'O', 'CALL', 'T', 'Phone call to customer', 20261230, 'O', 'SYSADMIN', 20261120),
+  ('C001', '3', '', 'BILLING', 'Statement sent to accounts payable.', 'O', 'EMAIL', 'R', 'E-mail reminder', 20261222, 'O', 'SYSADMIN', 20261201),
+  ('C001', '4', '000102', '', 'Reminder letter sent for the September invoice.', 'O', '', '', '', 0, '', 'SYSADMIN', 20261205),
+  ('C002', '1', '000301', '', 'Left a message about the June invoice.', 'O', 'CALL', 'T', 'Phone call to customer', 20250101, 'O', 'SYSADMIN', 20241220);
+
+insert into XUserCustList (userid, custid, custname) values
+  ('SYSADMIN', 'C002', 'Baker Hardware');

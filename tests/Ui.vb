@@ -125,7 +125,7 @@ Public Module Ui
 
     ''' <summary>
     ''' Types into a field and leaves it (a combo takes the item of that text, a check box "1" or
-    ''' "0", an option button is chosen); a message box that this opens stays open.
+    ''' "0", an option button is clicked); a message box that this opens stays open.
     ''' </summary>
     Public Sub Type(form As Form, name As String, text As String)
         Dim c As Control = Field(form, name)
@@ -135,10 +135,8 @@ Public Module Ui
                 If TypeOf c Is ComboBox Then
                     Dim combo As ComboBox = DirectCast(c, ComboBox)
                     combo.SelectedIndex = combo.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString = text)
-                ElseIf TypeOf c Is CheckBox Then
-                    DirectCast(c, CheckBox).Checked = (text = "1")
-                ElseIf TypeOf c Is RadioButton Then
-                    DirectCast(c, RadioButton).Checked = True
+                ElseIf TypeOf c Is CheckBox AndAlso DirectCast(c, CheckBox).Checked <> (text = "1") OrElse TypeOf c Is RadioButton Then
+                    Click(c)
                 Else
                     c.Text = text
                 End If
@@ -177,6 +175,11 @@ Public Module Ui
         Dim g As DataGridView = DirectCast(Field(form, grid), DataGridView)
         Return Run(Function() g.Rows.Cast(Of DataGridViewRow).Take(g.Rows.Count - 1).Select(Function(r) r.Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)).ToArray()).ToList())
     End Function
+
+    ''' <summary>A click as the user's, also on a control that is hidden.</summary>
+    Private Sub Click(c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
 
     Public Sub Click(form As Form, name As String)
         Dim c As Control = Field(form, name)

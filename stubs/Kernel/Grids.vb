@@ -162,7 +162,7 @@ Namespace Solomon.Kernel
             Display(a)
         End Sub
 
-        ''' <summary>Reloads the grid's rows through its DBNav, header keys read now, its own key as a wildcard.</summary>
+        ''' <summary>Reloads the grid's rows through its DBNav, header keys read now, its own key as a wildcard; a row's columns fill its buffers in turn.</summary>
         Public Sub Load(grid As DSLGrid)
             Dim a As MemArray = OfGrid(grid)
             Dim rows As List(Of Object()) = Bindings.NavRows(grid.DBNav, Nothing)

@@ -26,8 +26,21 @@ Public Class ActionTests
         Line(form, "Spread2", 0)
         Type(form, "cUserID", "MBROWN")
         Assert.Equal("Mark Brown", Value(form, "cUserName"))
+        Type(form, "cStatus1", "Inactive")
         Press(form, "Save")
         Assert.Equal({"LETTER", "A", "XC16800", "SYSADMIN"}, Rows("select actionid, status, crtd_prog, lupd_user from xnaactionusr where userid = 'MBROWN'")(0))
+        Assert.Equal("Active", Value(form, "cStatus1"))
+        Close(form)
+    End Sub
+
+    <Fact>
+    Public Sub EachGridShowsItsLinesWithinItsFrameUnderTheFieldsHeadings()
+        Dim form As XC16800.Form1 = Open(Of XC16800.Form1)()
+        For Each name As String In {"Spread1", "Spread2"}
+            Dim g As DataGridView = DirectCast(Field(form, name), DataGridView)
+            Assert.True(Run(Function() g.Bottom <= g.Parent.ClientSize.Height AndAlso g.Right <= g.Parent.ClientSize.Width AndAlso g.DisplayRectangle.Height >= g.ColumnHeadersHeight + 5 * g.RowTemplate.Height))
+        Next
+        Assert.Equal({"Action ID", "Description", "Next Contact # Days"}, Run(Function() form.Spread1.Columns.Cast(Of DataGridViewColumn).Take(3).Select(Function(c) c.HeaderText).ToArray()))
         Close(form)
     End Sub
 

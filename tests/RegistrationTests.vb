@@ -19,13 +19,13 @@ Public Class RegistrationTests
     End Sub
 
     <Fact>
-    Public Sub ALineWithoutAModulePasses()
+    Public Sub ALineWithoutAModulePassesTheKeyCheckAndIsRefusedForItsModule()
         Dim form As SS19100.Form1 = Open(Of SS19100.Form1)(nag:=False)
         Line(form, "spread1", Lines(form, "spread1").Count)
         Type(form, "cKey", "NOMODULE")
         Press(form, "Save")
-        Assert.Null(OpenMessage())
-        Assert.Equal("", Scalar("select module from xssreg where regkey = 'NOMODULE'"))
+        Assert.Equal("A value is required in this field.", Answer("OK"))
+        Assert.Null(Scalar("select module from xssreg where regkey = 'NOMODULE'"))
         Close(form)
     End Sub
 

@@ -33,12 +33,14 @@ Public Class SetupTests
     End Sub
 
     <Fact>
-    Public Sub BrowseAddsOneTrailingBackslash()
+    Public Sub BrowseAddsOneTrailingBackslashAndSaveWritesIt()
         Dim form As XC14700.Form1 = Open(Of XC14700.Form1)()
         Run(Sub() form.FolderBrowserDialog1.SelectedPath = "/tmp")
         Click(form, "cmd_browse")
         Answer("OK")
         Assert.Equal("/tmp\", Value(form, "cDefFilePath"))
+        Press(form, "Save")
+        Assert.Equal("/tmp\", Scalar("select deffilepath from xarcolpalsetup"))
         Close(form)
     End Sub
 

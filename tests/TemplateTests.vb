@@ -58,13 +58,23 @@ Public Class TemplateTests
     End Sub
 
     <Fact>
-    Public Sub TargetCustomerOnlyDeletesEveryLine()
+    Public Sub TargetCustomerOnlyDeletesEveryLineAndANewOneTakesTheTemplate()
         Dim form As XC26500.Form1 = WithTemplate("CONLY", "NAME", "ADDR")
         Assert.Equal(2, Lines(form, "spread1").Count)
+        Line(form, "spread1", 0)
         Type(form, "cbTarget", "Customer Only")
         Assert.Empty(Lines(form, "spread1"))
+        Type(form, "cBOOKMARK", "NEW")
         Press(form, "Save")
-        Assert.Null(Scalar("select bookmark from xtempld where templid = 'CONLY'"))
+        Assert.Equal({"NEW"}, Rows("select bookmark from xtempld where templid = 'CONLY'").Select(Function(r) r(0)))
+        Close(form)
+    End Sub
+
+    <Fact>
+    Public Sub NewEmptiesTheLinesOfTheTemplateLeft()
+        Dim form As XC26500.Form1 = WithTemplate("LEFT", "NAME")
+        Press(form, "New", "cTemplateID")
+        Assert.Empty(Lines(form, "spread1"))
         Close(form)
     End Sub
 

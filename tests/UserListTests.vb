@@ -42,14 +42,28 @@ Public Class UserListTests
     End Sub
 
     <Fact>
-    Public Sub AFourthCustomerIsRefusedWhileUnregistered()
-        GiveCustomers("MBROWN", "C001", "C002", "C003")
+    Public Sub AFourthCustomerIsRefusedWhileUnregisteredAndCancelDropsTheUnsavedOne()
+        GiveCustomers("MBROWN", "C001", "C002")
         Dim form As XC16700.Form1 = Open(Of XC16700.Form1)()
         Type(form, "cUserID", "MBROWN")
+        Line(form, "SAFGrid1", 2)
+        Type(form, "cCustID", "C003")
         Line(form, "SAFGrid1", 3)
         Type(form, "cCustID", "C004")
         Assert.Contains("A maximum of 3 customers", Answer("OK"))
-        Run(Sub() form.cCustID.Text = "")
+        Press(form, "Cancel")
+        Assert.Equal({"C001", "C002"}, Lines(form, "SAFGrid1").Select(Function(l) l(0)))
+        Close(form)
+    End Sub
+
+    <Fact>
+    Public Sub AnUnknownUserIsRefusedAndNeverAddedToTheUsers()
+        Dim form As XC16700.Form1 = Open(Of XC16700.Form1)()
+        Type(form, "cUserID", "NOBODY")
+        Assert.Contains("'NOBODY' is not valid", Answer("OK"))
+        Run(Sub() form.cUserID.Text = "")
+        Press(form, "Save")
+        Assert.Null(Scalar("select userid from userrec where userid = 'NOBODY'"))
         Close(form)
     End Sub
 
@@ -79,10 +93,17 @@ Public Class UserListTests
         Close(form)
     End Sub
 
+    Private Function OpenLists(ParamArray lists As String()) As XC26600.Form1
+        Rows("delete from xuserlists where userid = 'SYSADMIN'")
+        For Each l As String In lists
+            Rows("insert into xuserlists (userid, listid, listname) values ('SYSADMIN', @p0, @p1) returning 1", l.Split(":"c)(0), l.Split(":"c)(1))
+        Next
+        Return Open(Of XC26600.Form1)()
+    End Function
+
     <Fact>
     Public Sub TheSignedInUsersListsAreShownAddedAndChanged()
-        Rows("insert into xuserlists (userid, listid, listname) values ('SYSADMIN', 'L1', 'First') returning 1")
-        Dim form As XC26600.Form1 = Open(Of XC26600.Form1)()
+        Dim form As XC26600.Form1 = OpenLists("L1:First")
         Assert.Equal("SYSADMIN", Value(form, "cUserID"))
         Assert.Equal({"L1", "First"}, Lines(form, "SAFGrid1")(0))
         Type(form, "cListName", "Renamed")
@@ -91,6 +112,34 @@ Public Class UserListTests
         Type(form, "cListName", "Second")
         Press(form, "Save")
         Assert.Equal({({"L1", "Renamed", "XC26600"}), ({"L2", "Second", "XC26600"})}, Rows("select listid, listname, lupd_prog from xuserlists where userid = 'SYSADMIN' order by listid"))
+        Close(form)
+    End Sub
+
+    <Fact>
+    Public Sub ARenamedListLeavesNoOldRowAndANewListWithATakenIdSavesNothing()
+        Dim form As XC26600.Form1 = OpenLists("L1:First", "L3:Third")
+        Type(form, "cCustID", "L9")
+        Press(form, "Save")
+        Assert.Equal({"L3", "L9"}, Rows("select listid from xuserlists where userid = 'SYSADMIN' order by listid").Select(Function(r) r(0)))
+        Line(form, "SAFGrid1", 0)
+        Type(form, "cListName", "Changed")
+        Line(form, "SAFGrid1", 2)
+        Type(form, "cCustID", "L3")
+        Type(form, "cListName", "Other")
+        Press(form, "Save")
+        Assert.Contains("already exists", Answer("OK"))
+        Assert.Equal({"Third", "First"}, Rows("select listname from xuserlists where userid = 'SYSADMIN' order by listid").Select(Function(r) r(0)))
+        Close(form)
+    End Sub
+
+    <Fact>
+    Public Sub AListWithoutAnIdIsRefusedOnSave()
+        Dim form As XC26600.Form1 = OpenLists()
+        Line(form, "SAFGrid1", 0)
+        Type(form, "cListName", "No id")
+        Press(form, "Save")
+        Assert.Contains("A value is required", Answer("OK"))
+        Assert.Null(Scalar("select listid from xuserlists where userid = 'SYSADMIN'"))
         Close(form)
     End Sub
 

@@ -58,6 +58,11 @@ Partial Friend Class Form1
             ' The buffer field was set directly rather than through the control, so the control
             ' must be redrawn to show the new path.
             DispField(cDefFilePath)
+            ' The path is set in code, not typed, so the level is marked changed for Save to
+            ' write it.
+            If TestLevelChg(0) = 4 Then
+                SetLevelChg(0, 2)
+            End If
 
         End If
 

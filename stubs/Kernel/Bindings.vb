@@ -33,6 +33,8 @@ Namespace Solomon.Kernel
         Public Update As DSLUpdate
         Private ReadOnly Shown As New Dictionary(Of IDSLField, String)
         Private ReadOnly LevelStatus As New Dictionary(Of Integer, Short)
+        ''' <summary>Each header level's record as it was read or last saved: Save writes it by this key.</summary>
+        Private ReadOnly Fetched As New Dictionary(Of Integer, SolomonDataObject)
         Private ReadOnly Disabled As New Dictionary(Of Integer, Integer)
         Private StatusLabel As ToolStripStatusLabel
         Private Showing As Boolean
@@ -45,6 +47,7 @@ Namespace Solomon.Kernel
             Fields.Clear()
             Shown.Clear()
             LevelStatus.Clear()
+            Fetched.Clear()
             Disabled.Clear()
         End Sub
 
@@ -172,14 +175,20 @@ Namespace Solomon.Kernel
         Public Function Check(f As IDSLField, value As String) As Boolean
             Dim title As String = If(Form Is Nothing, "", Form.Text)
             If f.Blankerr AndAlso value.Trim = "" Then
-                MessBox("A value is required in this field.", 48, title)
+                MessBox(Required, 48, title)
                 Return False
             End If
             Dim level As Integer = LevelOf(f)
             Dim grid As MemArray = Grids.OfLevel(level)
+            ' A line typed into is entered first, so a new one gets its LineGotFocusEvent.
+            If grid IsNot Nothing AndAlso Not grid.Focused Then
+                Grids.Entered(grid, grid.Current)
+                f.Value = value
+            End If
             Dim fetchesRecord As Boolean = IsKey(f) AndAlso LastKey(level) Is f AndAlso grid Is Nothing
             Dim ret As Short = 0
-            If Not fetchesRecord AndAlso value.Trim <> "" AndAlso Nav(f.PV) IsNot Nothing Then ret = NavFetch(f.PV, value, Nothing)
+            ' A key whose level has New turned off must name a record that is there.
+            If (Not fetchesRecord OrElse IsOff(level, "New")) AndAlso value.Trim <> "" AndAlso Nav(f.PV) IsNot Nothing Then ret = NavFetch(f.PV, value, Nothing)
             Dim chk As String = value
             f.RaiseChk(chk, ret)
             If ret <> 0 Then
@@ -202,6 +211,7 @@ Namespace Solomon.Kernel
             Dim buf As Buffer = BufferOf(key)
             If NavFetch(key.PV, Text(key), buf.B) = 0 Then
                 Status(level) = 4
+                Fetched(level) = Grids.Copy(buf.B)
             Else
                 Dim keys As List(Of IDSLField) = Fields.Where(Function(k) IsKey(k) AndAlso LevelOf(k) = level).ToList()
                 Dim values As List(Of String) = keys.Select(Function(k) Text(k)).ToList()
@@ -257,12 +267,17 @@ Namespace Solomon.Kernel
 
         '---- levels and the toolbar
 
+        ''' <summary>Blank buffers and defaults from the level down; the grids below it are emptied.</summary>
         Private Sub ResetLevel(level As Integer)
             For Each b As Buffer In Buffers.Values.Where(Function(x) x.Level >= level AndAlso x.Level < 15)
                 b.B.CopyClass(b.N)
+                Fetched.Remove(b.Level)
             Next
             For Each f As IDSLField In Fields.Where(Function(x) LevelOf(x) >= level AndAlso LevelOf(x) < 15)
                 ApplyDefault(f)
+            Next
+            For Each a As MemArray In Grids.Arrays.Values.Where(Function(x) x.Grid IsNot Nothing AndAlso x.Level > level).ToList()
+                Grids.Load(a.Grid, True)
             Next
         End Sub
 
@@ -282,6 +297,12 @@ Namespace Solomon.Kernel
             If TypeOf Form.ActiveControl Is DSLGrid Then Return Grids.OfGrid(DirectCast(Form.ActiveControl, DSLGrid)).Level
             Dim f As IDSLField = TryCast(Form.ActiveControl, IDSLField)
             Return If(f IsNot Nothing AndAlso Fields.Contains(f), LevelOf(f), 0)
+        End Function
+
+        Private Function IsOff(level As Integer, button As String) As Boolean
+            Dim m As Integer = 0
+            Disabled.TryGetValue(level, m)
+            Return (m And (1 << Array.IndexOf(Buttons, button))) <> 0
         End Function
 
         Public Sub SetButton(mask As Short, level As Short, onOff As Boolean)
@@ -319,9 +340,7 @@ Namespace Solomon.Kernel
         ''' <summary>Runs a toolbar button, unless SetButton turned it off for the active level.</summary>
         Public Sub Press(button As String)
             Dim level As Integer = ActiveLevel()
-            Dim m As Integer = 0
-            Disabled.TryGetValue(level, m)
-            If (m And (1 << Array.IndexOf(Buttons, button))) <> 0 Then Return
+            If IsOff(level, button) Then Return
             Select Case button
                 Case "Save" : Save()
                 Case "New" : NewRecord(level)
@@ -331,7 +350,10 @@ Namespace Solomon.Kernel
             End Select
         End Sub
 
-        ''' <summary>UpdateEvent for each changed level in order, then every change written in one transaction.</summary>
+        ''' <summary>
+        ''' The required fields of each changed level and line checked, UpdateEvent for each changed
+        ''' level in order, then every change written in one transaction and shown as saved.
+        ''' </summary>
         Private Sub Save()
             Dim active As IDSLField = TryCast(Form.ActiveControl, IDSLField)
             If active IsNot Nothing AndAlso Shown.ContainsKey(active) AndAlso active.Value <> Shown(active) AndAlso Not Check(active, active.Value) Then Return
@@ -340,6 +362,7 @@ Namespace Solomon.Kernel
             Next
             Dim levels As Integer = LevelCount()
             Dim changed As List(Of Integer) = Enumerable.Range(0, levels).Where(Function(l) Status(l) <> 4).ToList()
+            If Not changed.All(AddressOf Complete) Then Return
             For i As Integer = 0 To changed.Count - 1
                 If Update.RaiseUpdate(CShort(changed(i)), CShort(If(Status(changed(i)) = 1, -1, 0)), CShort(i), CShort(changed.Count - i - 1)) <> 0 Then Return
                 Dim grid As MemArray = Grids.OfLevel(changed(i))
@@ -351,7 +374,7 @@ Namespace Solomon.Kernel
                     If Grids.OfLevel(l) IsNot Nothing Then
                         Grids.Write(Grids.OfLevel(l))
                     ElseIf WriteTable(l) IsNot Nothing Then
-                        Db.WriteRow(WriteTable(l), HeaderBuffer(l).B, "U")
+                        Db.WriteRow(WriteTable(l), HeaderBuffer(l).B, "U", If(Fetched.ContainsKey(l), Fetched(l), Nothing))
                     End If
                 Next
                 Db.EndTran(True)
@@ -362,10 +385,35 @@ Namespace Solomon.Kernel
             End Try
             For Each l As Integer In changed
                 Status(l) = 4
-                If Grids.OfLevel(l) IsNot Nothing Then Grids.Saved(Grids.OfLevel(l))
+                If Grids.OfLevel(l) Is Nothing Then
+                    If HeaderBuffer(l) IsNot Nothing Then Fetched(l) = Grids.Copy(HeaderBuffer(l).B)
+                Else
+                    Grids.Saved(Grids.OfLevel(l))
+                    Grids.Display(Grids.OfLevel(l))
+                End If
             Next
+            ShowAll()
             StatusText("Saved")
         End Sub
+
+        Private Const Required As String = "A value is required in this field."
+
+        ''' <summary>
+        ''' The required (Blankerr) fields of a changed level, or of each new or changed line of its
+        ''' grid: one left blank is refused as leaving it is, on its line.
+        ''' </summary>
+        Private Function Complete(level As Integer) As Boolean
+            Dim grid As MemArray = Grids.OfLevel(level)
+            For Each f As IDSLField In Fields.Where(Function(x) x.Blankerr AndAlso LevelOf(x) = level)
+                Dim line As Integer = If(grid Is Nothing, If(Text(f).Trim = "", 0, -1), grid.Rows.FindIndex(Function(r) r.Status <> 4 AndAlso CStr(Grids.CellText(grid, r, f)).Trim = ""))
+                If line < 0 Then Continue For
+                If grid IsNot Nothing Then Grids.Entered(grid, line)
+                DirectCast(f, Control).Focus()
+                MessBox(Required, 48, Form.Text)
+                Return False
+            Next
+            Return True
+        End Function
 
         Public Sub ShowAll()
             For Each f As IDSLField In Fields
@@ -406,13 +454,20 @@ Namespace Solomon.Kernel
             ShowAll()
         End Sub
 
+        ''' <summary>Drops the unsaved changes and lines of the level and those below it: what is saved shows again.</summary>
         Private Sub CancelRecord(level As Integer)
+            Dim grid As MemArray = Grids.OfLevel(level)
             Dim key As IDSLField = LastKey(level)
-            If key IsNot Nothing AndAlso Text(key) <> "" Then
+            For l As Integer = level To LevelCount() - 1
+                Status(l) = 4
+            Next
+            If grid IsNot Nothing Then
+                Grids.Load(grid.Grid)
+                LoadDetails(level)
+            ElseIf key IsNot Nothing AndAlso Text(key) <> "" Then
                 FetchRecord(key, level)
             Else
                 ResetLevel(level)
-                Status(level) = 4
                 ShowAll()
             End If
         End Sub
@@ -445,6 +500,7 @@ Namespace Solomon.Kernel
                 Case Else : target = If(at < 0, 0, Math.Max(at - 1, 0))
             End Select
             buf.B.FillFrom(rows(target))
+            Fetched(level) = Grids.Copy(buf.B)
             Status(level) = 4
             ShowAll()
             LoadDetails(level)

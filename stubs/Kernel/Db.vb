@@ -149,29 +149,42 @@ Namespace Solomon.Kernel
         End Function
 
         ''' <summary>
-        ''' Writes a buffer to a table by position: "D" deletes by primary key, otherwise the row
-        ''' is updated by primary key and inserted when there was none.
+        ''' Writes a buffer to a table by position: "D" deletes by primary key, "N" inserts a new
+        ''' row and refuses a key that is taken, otherwise the row is updated by primary key and
+        ''' inserted when there was none. The primary key is read from key when given (the values
+        ''' the row was read with), else from the buffer.
         ''' </summary>
-        Public Sub WriteRow(table As String, buf As SolomonDataObject, mode As String)
+        Public Sub WriteRow(table As String, buf As SolomonDataObject, mode As String, Optional key As SolomonDataObject = Nothing)
             Dim keys As List(Of String) = Nothing
             Dim names As List(Of String) = Columns(table, keys)
             Dim values As List(Of Object) = buf.ColumnValues()
+            Dim old As List(Of Object) = If(key, buf).ColumnValues()
             Dim n As Integer = Math.Min(names.Count, values.Count)
-            Dim where As String = String.Join(" and ", keys.Select(Function(k) k & " = @v" & names.IndexOf(k)))
+            Dim where As String = String.Join(" and ", keys.Select(Function(k) k & " = @k" & names.IndexOf(k)))
             If where <> "" Then where = " where " & where
+            Dim insert As String = "insert into " & table & " (" & String.Join(", ", names.Take(n)) & ") values (" & String.Join(", ", Enumerable.Range(0, n).Select(Function(i) "@v" & i)) & ")"
             Dim cmd As NpgsqlCommand
             If mode = "D" Then
                 cmd = Command("delete from " & table & where)
+            ElseIf mode = "N" Then
+                cmd = Command(insert)
             Else
                 cmd = Command("update " & table & " set " & String.Join(", ", Enumerable.Range(0, n).Select(Function(i) names(i) & " = @v" & i)) & where)
             End If
             For i As Integer = 0 To n - 1
                 cmd.Parameters.AddWithValue("v" & i, values(i))
             Next
-            If cmd.ExecuteNonQuery() = 0 AndAlso mode <> "D" Then
-                cmd.CommandText = "insert into " & table & " (" & String.Join(", ", names.Take(n)) & ") values (" & String.Join(", ", Enumerable.Range(0, n).Select(Function(i) "@v" & i)) & ")"
-                cmd.ExecuteNonQuery()
-            End If
+            For Each k As String In keys
+                cmd.Parameters.AddWithValue("k" & names.IndexOf(k), old(names.IndexOf(k)))
+            Next
+            Try
+                If cmd.ExecuteNonQuery() = 0 AndAlso mode <> "D" Then
+                    cmd.CommandText = insert
+                    cmd.ExecuteNonQuery()
+                End If
+            Catch ex As PostgresException When ex.SqlState = "23505"
+                Throw New InvalidOperationException("A record with the key " & String.Join(", ", keys.Select(Function(k) CStr(values(names.IndexOf(k))).Trim)) & " already exists in " & table & ".")
+            End Try
             cmd.Dispose()
         End Sub
 

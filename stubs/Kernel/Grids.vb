@@ -7,6 +7,8 @@ Namespace Solomon.Kernel
     Friend Class MemRow
         Public Values As New List(Of SolomonDataObject)
         Public Status As Short
+        ''' <summary>The first buffer as it was read or last saved; Nothing for a new row.</summary>
+        Public Loaded As SolomonDataObject
     End Class
 
     Friend Class MemArray
@@ -36,8 +38,7 @@ Namespace Solomon.Kernel
             Dim h As Short = CShort(Arrays.Keys.DefaultIfEmpty(0).Max() + 1)
             Arrays(h) = a
             If grid IsNot Nothing Then
-                ' The designers size the grid as a bar; it is made tall enough to show its lines.
-                grid.Height = Math.Max(grid.Height, 150)
+                Place(grid)
                 MakeColumns(a)
                 ' A line is entered once the grid has finished moving its current cell.
                 AddHandler grid.CurrentCellChanged, Sub()
@@ -56,11 +57,35 @@ Namespace Solomon.Kernel
             Return h
         End Function
 
-        ''' <summary>One column for each field of the grid's level.</summary>
+        ''' <summary>
+        ''' A grid's real size is kept in its OcxState, which is not here: the grid is laid under
+        ''' the other controls of its container, across it and at least five lines tall; a
+        ''' container without room grows, what stands below it moves down and what frames it grows.
+        ''' </summary>
+        Private Sub Place(grid As DSLGrid)
+            Dim box As Control = grid.Parent
+            Dim top As Integer = box.Controls.Cast(Of Control).Where(Function(c) c IsNot grid).Select(Function(c) c.Bottom).DefaultIfEmpty(0).Max() + 8
+            grid.SetBounds(8, top, box.ClientSize.Width - 16, Math.Max(grid.ColumnHeadersHeight + 5 * grid.RowTemplate.Height + 4, box.ClientSize.Height - top - 8))
+            grid.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
+            Dim grow As Integer = grid.Bottom + 8 - box.ClientSize.Height
+            While grow > 0 AndAlso Not TypeOf box Is Form
+                For Each c As Control In box.Parent.Controls
+                    If c Is box OrElse c.Dock <> DockStyle.None Then Continue For
+                    If c.Top >= box.Bottom Then c.Top += grow Else If c.Bottom >= box.Bottom Then c.Height += grow
+                Next
+                box.Height += grow
+                box = box.Parent
+            End While
+            If grow > 0 Then box.ClientSize = New Size(box.ClientSize.Width, box.ClientSize.Height + grow)
+        End Sub
+
+        ''' <summary>One column for each field of the grid's level, headed with the field's Heading.</summary>
         Public Sub MakeColumns(a As MemArray)
             a.Grid.Columns.Clear()
             For Each f As IDSLField In LevelFields(a)
-                a.Grid.Columns.Add(DirectCast(f, Control).Name, DirectCast(f, Control).Name)
+                Dim c As Control = DirectCast(f, Control)
+                Dim heading As String = CStr(c.GetType.GetProperty("Heading")?.GetValue(c))
+                a.Grid.Columns.Add(c.Name, If(heading <> "", heading, c.Name))
             Next
         End Sub
 
@@ -76,7 +101,7 @@ Namespace Solomon.Kernel
             Return Bindings.Fields.Where(Function(f) a.Bufs.Contains(Bindings.BufferOf(f).B) AndAlso Bindings.LevelOf(f) = a.Level).ToList()
         End Function
 
-        Private Function Copy(b As SolomonDataObject) As SolomonDataObject
+        Public Function Copy(b As SolomonDataObject) As SolomonDataObject
             Dim c As SolomonDataObject = CType(Activator.CreateInstance(b.GetType), SolomonDataObject)
             c.CopyClass(b)
             Return c
@@ -131,7 +156,7 @@ Namespace Solomon.Kernel
             Next
         End Sub
 
-        Private Function CellText(a As MemArray, r As MemRow, f As IDSLField) As Object
+        Public Function CellText(a As MemArray, r As MemRow, f As IDSLField) As Object
             Dim i As Integer = a.Bufs.IndexOf(Bindings.BufferOf(f).B)
             Dim p As Reflection.PropertyInfo = Bindings.PropertyOf(r.Values(i), Bindings.Parse(f.FieldName)(1))
             Return If(p Is Nothing, "", CStr(p.GetValue(r.Values(i))).TrimEnd())
@@ -162,10 +187,10 @@ Namespace Solomon.Kernel
             Display(a)
         End Sub
 
-        ''' <summary>Reloads the grid's rows through its DBNav, header keys read now, its own key as a wildcard.</summary>
-        Public Sub Load(grid As DSLGrid)
+        ''' <summary>Reloads the grid's rows through its DBNav, header keys read now, its own key as a wildcard; or empties it.</summary>
+        Public Sub Load(grid As DSLGrid, Optional empty As Boolean = False)
             Dim a As MemArray = OfGrid(grid)
-            Dim rows As List(Of Object()) = Bindings.NavRows(grid.DBNav, Nothing)
+            Dim rows As List(Of Object()) = If(empty, New List(Of Object()), Bindings.NavRows(grid.DBNav, Nothing))
             a.Rows.Clear()
             a.Deleted.Clear()
             For Each row As Object() In rows
@@ -174,6 +199,7 @@ Namespace Solomon.Kernel
                     r.Values.Add(Blank(b))
                 Next
                 r.Values(0).FillFrom(row)
+                r.Loaded = Copy(r.Values(0))
                 a.Rows.Add(r)
             Next
             a.Current = 0
@@ -183,13 +209,16 @@ Namespace Solomon.Kernel
             Display(a)
         End Sub
 
-        ''' <summary>Writes the array's new, changed and deleted rows to its table.</summary>
+        ''' <summary>
+        ''' Writes the array's deleted, changed and new rows to its table, each by the key it was
+        ''' read with; a new row whose key is taken is refused.
+        ''' </summary>
         Public Sub Write(a As MemArray)
             For Each r As MemRow In a.Deleted
-                Db.WriteRow(a.Table, r.Values(0), "D")
+                Db.WriteRow(a.Table, If(r.Loaded, r.Values(0)), "D")
             Next
-            For Each r As MemRow In a.Rows.Where(Function(x) x.Status <> 4)
-                Db.WriteRow(a.Table, r.Values(0), "U")
+            For Each r As MemRow In a.Rows.Where(Function(x) x.Status <> 4).OrderByDescending(Function(x) x.Status)
+                Db.WriteRow(a.Table, r.Values(0), If(r.Status = 0, "N", "U"), r.Loaded)
             Next
         End Sub
 
@@ -197,6 +226,7 @@ Namespace Solomon.Kernel
             a.Deleted.Clear()
             For Each r As MemRow In a.Rows
                 r.Status = 4
+                r.Loaded = Copy(r.Values(0))
             Next
         End Sub
 
@@ -206,6 +236,8 @@ Namespace Solomon.Kernel
             If a.Rows(a.Current).Status <> 0 Then a.Deleted.Add(a.Rows(a.Current))
             a.Rows.RemoveAt(a.Current)
             a.Dirty = False
+            ' The line that takes its place is entered anew: a new one gets its LineGotFocusEvent.
+            a.Focused = False
             If a.Level < 15 Then Bindings.Status(a.Level) = 2
             ToBuffers(a)
             Return If(a.Current < a.Rows.Count, 0S, 9S)

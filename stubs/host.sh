@@ -28,5 +28,6 @@ as_pg "$bin/pg_ctl" -D "$top/.pgdata" status >/dev/null 2>&1 ||
 [ "${SL_FRESH:-}" = 1 ] && pg -d postgres -c "drop database if exists collections"
 if [ -z "$(pg -d postgres -tAc "select 1 from pg_database where datname = 'collections'")" ]; then
   pg -d postgres -c "create database collections"
-  for f in stubs/db/host.sql db/schema.sql stubs/db/sample.sql; do pg -d collections -f "$top/$f" >/dev/null; done
+  # The sample templates' paths start with the host folder (psql variable host).
+  for f in stubs/db/host.sql db/schema.sql stubs/db/sample.sql; do pg -d collections -v host="$top/stubs/host/" -f "$top/$f" >/dev/null; done
 fi

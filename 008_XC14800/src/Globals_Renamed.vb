@@ -405,16 +405,16 @@ Module Globals_Renamed
 
             Case "15DAYS"
                 DatePlusDays(bpes.Today, 15, dtePlusDays)
-                sText = dtePlusDays.ToString("mmmm d, yyyy")
+                sText = Date.ParseExact(CStr(dtePlusDays), "yyyyMMdd", Nothing).ToString("MMMM d, yyyy")
             Case "30DAYS"
                 DatePlusDays(bpes.Today, 30, dtePlusDays)
-                sText = dtePlusDays.ToString("mmmm d, yyyy")
+                sText = Date.ParseExact(CStr(dtePlusDays), "yyyyMMdd", Nothing).ToString("MMMM d, yyyy")
             Case "45DAYS"
                 DatePlusDays(bpes.Today, 45, dtePlusDays)
-                sText = dtePlusDays.ToString("mmmm d, yyyy")
+                sText = Date.ParseExact(CStr(dtePlusDays), "yyyyMMdd", Nothing).ToString("MMMM d, yyyy")
             Case "90DAYS"
                 DatePlusDays(bpes.Today, 90, dtePlusDays)
-                sText = dtePlusDays.ToString("mmmm d, yyyy")
+                sText = Date.ParseExact(CStr(dtePlusDays), "yyyyMMdd", Nothing).ToString("MMMM d, yyyy")
             Case "USERNAME" : sText = Trim(bUserrec.UserName)
             Case "USERLOC" : sText = Trim(bUserrec.Location)
             Case "USERPHONE"

@@ -71,3 +71,22 @@ insert into xuserlistdet (userid, listid, custid) values
   ('SYSADMIN', 'OVERDUE', 'C002'),
   ('SYSADMIN', 'OVERDUE', 'C005'),
   ('JSMITH', 'CALLS', 'C001');
+
+-- A letter (DO) and an e-mail (EM) template: plain-text files in the host folder's Templates,
+-- with {Bookmark} and ~BOOKMARK~ marks, and the data field each mark takes.
+insert into xtempl (templid, templdesc, templtype, templtarget, templpath) values
+  ('REMIND', 'Payment reminder letter', 'DO', '%', :'host' || 'Templates/Reminder.txt'),
+  ('STMT', 'Statement e-mail', 'EM', '%', :'host' || 'Templates/Statement.txt');
+
+insert into xtempld (templid, bookmark, datafield) values
+  ('REMIND', 'CoName', 'CUNAME'),
+  ('REMIND', 'Address', 'CUADDR1'),
+  ('REMIND', 'CityStateZip', 'CUCSZ'),
+  ('REMIND', 'Salutation', 'CUBSAL'),
+  ('REMIND', 'Balance', 'CBAL'),
+  ('REMIND', 'DueBy', '15DAYS'),
+  ('REMIND', 'User', 'USERNAME'),
+  ('STMT', 'SALUTATION', 'CUBSAL'),
+  ('STMT', 'BALANCE', 'CBAL'),
+  ('STMT', 'DUEBY', '30DAYS'),
+  ('STMT', 'USER', 'USERNAME');

@@ -457,6 +457,11 @@ begin
     || ', refnbr' using custid, docopt, includeapps, val;
 end $$;
 
+-- The shipper an order invoice was made from (company, invoice number).
+create function XShipper_RefNbr(varchar, varchar) returns setof SOShipHeader language sql as $$
+  select * from SOShipHeader where cpnyid = $1 and invcnbr = $2 order by shipperid
+$$;
+
 -- The customer's notes, newest first: open ones (O), all (%), or those of one document (R).
 create function XCollectorNotes_Status(varchar, varchar, varchar, varchar) returns setof XCollectorNotes language sql as $$
   select * from XCollectorNotes

@@ -101,7 +101,7 @@ Partial Friend Class Form1
     ''------------------------------------------------------------------------------------------------
     Private WithEvents oWriteOff As SIVApplication
 
-    Private Sub oWriteoff_Message(ByVal MessageNumber As Integer, ByVal MessageText As String, ByVal MessageType As SWIMAPI.sivMessageType, ByRef MessageResponse As SWIMAPI.sivMessageResponse)
+    Private Sub oWriteoff_Message(ByVal MessageNumber As Integer, ByVal MessageText As String, ByVal MessageType As SWIMAPI.sivMessageType, ByRef MessageResponse As SWIMAPI.sivMessageResponse) Handles oWriteOff.Message
         On Error GoTo Message_err
         ' The write-off screen runs unattended, so its prompts are answered here: information gets
         ' OK, questions Yes, warnings No. Types 4 and 6 leave MessageResponse as passed in.

@@ -45,7 +45,8 @@ insert into UserRec (rectype, userid, username, location, phone, emailaddress) v
 
 insert into RptFormat (reportnbr, formatname, displayindex, filename) values
   ('08600', 'STANDARD', 0, '08600'),
-  ('08600', 'ARCOLLECTIONS', 1, '08600');
+  ('08600', 'ARCOLLECTIONS', 1, '08600'),
+  ('08760', 'INVOICE', 0, '08760INV');
 
 insert into XAction (actionid, actiondesc, actionstatus, actiontype, nextcotactnumdays) values
   ('CALL', 'Phone call to customer', 'A', 'T', 7),
@@ -74,12 +75,52 @@ insert into ARDoc (custid, doctype, refnbr, cpnyid, batnbr, batseq, docdate, due
   ('C001', 'IN', '000201', '0020', '000002', 1, 20261120, 20261220, 100, 100, 'CAD', 135, 135, 1, 1, '', 'PO-9001', '', 0, 0, 'Consulting'),
   ('C002', 'IN', '000301', '0010', '000011', 3, 20260601, 20260701, 600, 600, 'USD', 600, 600, 1, 1, 'P300', '', '', 0, 0, 'Display stands'),
   ('C003', 'IN', '000350', '0010', '000011', 4, 20261201, 20261231, 1300, 1300, 'USD', 1300, 1300, 1, 1, '', '', '', 0, 0, 'Wiring'),
-  ('C005', 'IN', '000401', '0010', '000003', 1, 20251101, 20251201, 900, 900, 'USD', 900, 900, 1, 1, '', '', '', 0, 0, 'Banquet');
+  ('C005', 'IN', '000401', '0010', '000003', 1, 20251101, 20251201, 900, 900, 'USD', 900, 900, 1, 1, '', '', '', 0, 0, 'Banquet'),
+  ('C003', 'IN', '000360', '0010', '000020', 1, 20261115, 20261215, 420, 420, 'USD', 420, 420, 1, 1, '', 'PO-3360', '', 0, 0, 'Order 3360'),
+  ('C003', 'IN', '000370', '0010', '000021', 1, 20261201, 20261231, 2500, 2500, 'USD', 2500, 2500, 1, 1, 'P400', '', '', 0, 0, 'Panel upgrade billing'),
+  ('C003', 'PA', '000395', '0010', '000024', 1, 20261205, 20261205, 200, 200, 'USD', 200, 200, 1, 1, '', '', '', 0, 0, 'Check 1212');
+
+-- Service invoices: their batches and documents were made by the service programs.
+insert into ARDoc (custid, doctype, refnbr, cpnyid, batnbr, batseq, docdate, duedate, origdocamt, docbal, curyid,
+                   curyorigdocamt, curydocbal, opendoc, rlsed, crtd_prog, docdesc) values
+  ('C003', 'IN', '000380', '0010', '000022', 1, 20261120, 20261220, 180, 180, 'USD', 180, 180, 1, 1, 'SN01000', 'Service call'),
+  ('C003', 'IN', '000390', '0010', '000023', 1, 20261125, 20261225, 95, 95, 'USD', 95, 95, 1, 1, 'SD01000', 'Service contract');
+
+-- The documents' batches: AR invoices and payments, an order (OM) and a project billing (BI) batch.
+insert into Batch (module, batnbr, cpnyid, jrnltype, crtd_prog, rlsed, status) values
+  ('AR', '000002', '0020', 'AR', '08010', 1, 'P'),
+  ('AR', '000003', '0010', 'AR', '08010', 1, 'P'),
+  ('AR', '000005', '0010', 'AR', '08010', 1, 'P'),
+  ('AR', '000008', '0010', 'AR', '08010', 1, 'P'),
+  ('AR', '000011', '0010', 'AR', '08010', 1, 'P'),
+  ('AR', '000012', '0010', 'AR', '08030', 1, 'P'),
+  ('AR', '000013', '0010', 'AR', '08010', 1, 'P'),
+  ('AR', '000020', '0010', 'OM', '', 1, 'P'),
+  ('BI', '000021', '0010', 'BI', '', 1, 'P'),
+  ('AR', '000022', '0010', 'AR', 'SN01000', 1, 'P'),
+  ('AR', '000023', '0010', 'AR', 'SD01000', 1, 'P'),
+  ('AR', '000024', '0010', 'AR', '08030', 1, 'P');
+
+insert into SOShipHeader (cpnyid, shipperid, custid, ordnbr, invcnbr, invcdate) values
+  ('0010', 'SH003360', 'C003', 'SO003360', '000360', 20261115);
+
+insert into PJInvHdr (draft_num, invoice_num, customer, project_billwith, inv_format_cd, invoice_date, begin_date, end_date,
+                      last_bill_date, ih_id11) values
+  ('D00370', '000370', 'C003', 'P400', 'PROG', 20261201, 20261101, 20261130, 0, '3');
+
+-- Project invoice formats (INVF codes): the report in data1, its print code in data2.
+insert into PJCode (code_type, code_value, data1, data2) values
+  ('INVF', 'PROG', 'BI450', ''),
+  ('INVF', 'STD', 'BI020', 'I1');
+
+insert into PJBill (project, inv_format_cd) values
+  ('P400', 'PROG');
 
 insert into PJProj (customer, project, project_desc, status_pa) values
   ('C001', 'P100', 'Warehouse expansion', 'A'),
   ('C001', 'P200', 'Store fit-out', 'A'),
-  ('C002', 'P300', 'Seasonal display', 'A');
+  ('C002', 'P300', 'Seasonal display', 'A'),
+  ('C003', 'P400', 'Panel upgrade', 'A');
 
 insert into XNoteContact (custid, contactid, addresstype, addrid, name, attn, phone) values
   ('C001', 'BILLING', 'BT', '', 'Acme Accounts', 'Accounts Payable', '2175550102'),

@@ -437,6 +437,36 @@ returns void language sql as $$
   from XCollectorNotes where custid = $1;
 $$;
 
+-- Saves a note line of the customer anew: the same values as XCollector_Insert_Notes, then the
+-- note's line number.
+create function XCollector_Edit_Notes(varchar, varchar, varchar, varchar, varchar, varchar, varchar, varchar, varchar,
+                                      varchar, varchar, varchar, varchar, varchar, varchar, varchar, varchar, varchar)
+returns void language sql as $$
+  update XCollectorNotes set lupd_user = $2, refnbr = $3, contactid = $4, notetext1 = $5, notetext2 = $6, notetext3 = $7,
+                             notetext4 = $8, notetext5 = $9, notetext6 = $10, notetext7 = $11, notetext8 = $12,
+                             actionid = $13, actiontype = $14, actiondesc = $15, nextactiondte = $16::integer,
+                             actionstatus = $17, lupd_datetime = to_char(current_date, 'YYYYMMDD')::integer
+  where custid = $1 and notelinenbr = $18;
+$$;
+
+-- Completes the open actions that the user added for the customer: those of one document
+-- (customer, document, user), or all of them (customer, user).
+create function XComplete_RefNbr(varchar, varchar, varchar) returns void language sql as $$
+  update XCollectorNotes set actionstatus = 'C', lupd_user = $3, lupd_datetime = to_char(current_date, 'YYYYMMDD')::integer
+  where custid = $1 and refnbr = $2 and crtd_user = $3 and actionstatus = 'O';
+$$;
+
+create function XComplete_All(varchar, varchar) returns void language sql as $$
+  update XCollectorNotes set actionstatus = 'C', lupd_user = $2, lupd_datetime = to_char(current_date, 'YYYYMMDD')::integer
+  where custid = $1 and crtd_user = $2 and actionstatus = 'O';
+$$;
+
+-- Sets the status of a note line's action: customer, line number, status.
+create function XUpdate_Action_Status(varchar, varchar, varchar) returns void language sql as $$
+  update XCollectorNotes set actionstatus = $3, lupd_datetime = to_char(current_date, 'YYYYMMDD')::integer
+  where custid = $1 and notelinenbr = $2;
+$$;
+
 -- The customer's documents as the collections screen shows them: open ones (O) or all, without
 -- payments and credit memos unless applications are included, sorted by reference (R), balance
 -- (B), document date (D) or project (P), and filtered when a document field, a comparison and a

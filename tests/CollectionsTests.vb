@@ -21,7 +21,7 @@ Public Class CollectionsTests
         Settle()
     End Sub
 
-    Private Function Column(form As Form, grid As String, name As String) As String()
+    Friend Shared Function Column(form As Form, grid As String, name As String) As String()
         Dim g As DataGridView = DirectCast(Field(form, grid), DataGridView)
         Dim i As Integer = Run(Function() g.Columns(name).Index)
         Return Lines(form, grid).Select(Function(l) l(i)).ToArray()

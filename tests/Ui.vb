@@ -104,11 +104,12 @@ Public Module Ui
 
     ''' <summary>
     ''' Opens a screen's Form1 as the program does, with its start parameters, and answers the
-    ''' nag of the unregistered package.
+    ''' nag of the unregistered package; make gives the form to open (such as the screen's default
+    ''' instance, which its code reaches as Form1) instead of a new one.
     ''' </summary>
-    Public Function Open(Of F As {Form, New})(Optional parms As String = Nothing, Optional nag As Boolean = True) As F
+    Public Function Open(Of F As {Form, New})(Optional parms As String = Nothing, Optional nag As Boolean = True, Optional make As Func(Of F) = Nothing) As F
         Environment.SetEnvironmentVariable("SL_PARMS", parms)
-        Dim form As F = Run(Function() New F())
+        Dim form As F = Run(Function() If(make Is Nothing, New F(), make()))
         Post(Sub() form.Show())
         If nag Then Assert.Contains("has not been registered", Answer("OK"))
         Settle()

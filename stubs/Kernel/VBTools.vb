@@ -326,8 +326,9 @@ Namespace Solomon.Kernel
             If modal Then frm.ShowDialog() Else frm.Show()
         End Sub
 
+        ''' <summary>Hides a sub-form; one shown modal ends its dialog, which gives the screen back.</summary>
         Public Sub HideForm(frm As Form)
-            frm.Hide()
+            If frm.Modal Then frm.DialogResult = DialogResult.Cancel Else frm.Hide()
         End Sub
 
         '---- messages

@@ -4,6 +4,14 @@ Imports Xunit
 ' Outlook stand-ins and the report runner. The lists made here sort after XC26600's L1 and L2.
 <Collection("Screens")>
 Public Class ListLetterTests
+    Implements IDisposable
+
+    ''' <summary>The signed-in user's own customers before the test, put back after it.</summary>
+    Private ReadOnly Own As String() = Rows("select custid from xusercustlist where userid = 'SYSADMIN'").Select(Function(r) CStr(r(0))).ToArray()
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Mine(Own)
+    End Sub
 
     ''' <summary>Opens the screen on a new list of the signed-in user with the given customers.</summary>
     Private Function OpenList(list As String, ParamArray customers As String()) As XC14800.Form1
@@ -63,7 +71,7 @@ Public Class ListLetterTests
                      "Sincerely," & vbLf & "System Administrator" & vbLf, letters(0))
         Assert.StartsWith("Cole Electric" & vbLf, letters(1))
         Assert.Equal({({"C001", "'REMIND'  Letter generated on '" & Today & "' by SYSADMIN", "C"}), ({"C003", "'REMIND'  Letter generated on '" & Today & "' by SYSADMIN", "C"})},
-                     Rows("select custid, notetext1, actionstatus from xcollectornotes where actiondesc = 'Letter generated' order by custid"))
+                     Rows("select custid, notetext1, actionstatus from xcollectornotes where notetext1 like '''REMIND''%' order by custid"))
         Close(form)
     End Sub
 

@@ -98,7 +98,7 @@ Public Module Ui
         Return Run(Function() AllControls(box).SelectMany(Function(c) If(TypeOf c Is ComboBox, DirectCast(c, ComboBox).Items.Cast(Of Object).Select(Function(i) i.ToString), {c.Text})).ToList())
     End Function
 
-    Private Function AllControls(parent As Control) As IEnumerable(Of Control)
+    Public Function AllControls(parent As Control) As IEnumerable(Of Control)
         Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(AllControls(c)))
     End Function
 

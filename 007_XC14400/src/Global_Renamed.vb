@@ -491,7 +491,7 @@ Module Global_Renamed
             Case "DUEDATE"
                 sRtnInfo = DateToStr(bARDoc.DueDate)
                 dtDueDate = bARDoc.DueDate
-                sRtnInfo = dtDueDate.ToString("mmmm d, yyyy")
+                sRtnInfo = Date.ParseExact(CStr(dtDueDate), "yyyyMMdd", Nothing).ToString("MMMM d, yyyy")
             Case "ORIGBAL"
                 sRtnInfo = FormatCurrency(bARDoc.CuryOrigDocAmt)
             Case "CURRBAL"
@@ -501,7 +501,7 @@ Module Global_Renamed
             Case "DOCDATE"
                 sRtnInfo = DateToStr(bARDoc.DocDate)
                 dtDueDate = bARDoc.DocDate
-                sRtnInfo = dtDueDate.ToString("mmmm d, yyyy")
+                sRtnInfo = Date.ParseExact(CStr(dtDueDate), "yyyyMMdd", Nothing).ToString("MMMM d, yyyy")
             Case "IVUSER1"
                 sRtnInfo = Trim$(bARDoc.User1)
             Case "IVUSER2"
@@ -525,16 +525,16 @@ Module Global_Renamed
             ' The offset is counted from bpes.Today, not from the machine clock.
             Case "15DAYS"
                 DatePlusDays(bpes.Today, 15, daysaddtocurrentdate)
-                sRtnInfo = daysaddtocurrentdate.ToString("mm/dd/yyyy")
+                sRtnInfo = Date.ParseExact(CStr(daysaddtocurrentdate), "yyyyMMdd", Nothing).ToString("MM/dd/yyyy")
             Case "30DAYS"
                 DatePlusDays(bpes.Today, 30, daysaddtocurrentdate)
-                sRtnInfo = daysaddtocurrentdate.ToString("mm/dd/yyyy")
+                sRtnInfo = Date.ParseExact(CStr(daysaddtocurrentdate), "yyyyMMdd", Nothing).ToString("MM/dd/yyyy")
             Case "45DAYS"
                 DatePlusDays(bpes.Today, 45, daysaddtocurrentdate)
-                sRtnInfo = daysaddtocurrentdate.ToString("mm/dd/yyyy")
+                sRtnInfo = Date.ParseExact(CStr(daysaddtocurrentdate), "yyyyMMdd", Nothing).ToString("MM/dd/yyyy")
             Case "90DAYS"
                 DatePlusDays(bpes.Today, 90, daysaddtocurrentdate)
-                sRtnInfo = daysaddtocurrentdate.ToString("mm/dd/yyyy")
+                sRtnInfo = Date.ParseExact(CStr(daysaddtocurrentdate), "yyyyMMdd", Nothing).ToString("MM/dd/yyyy")
             Case "USERNAME"
                 sRtnInfo = Trim$(bUserrec.UserName)
             Case "USERLOC"

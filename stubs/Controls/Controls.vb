@@ -149,7 +149,7 @@ Namespace Microsoft.Dynamics.SL.Controls
         Inherits DSLNumber
     End Class
 
-    ''' <summary>A check box; the field holds 1 or 0.</summary>
+    ''' <summary>A check box; the field holds its TrueText or FalseText where it has them, else 1 or 0.</summary>
     Public Class DSLCheck
         Inherits CheckBox
         Implements IDSLField
@@ -164,10 +164,11 @@ Namespace Microsoft.Dynamics.SL.Controls
         Public Property FalseText As String = ""
         Public Property Value As String Implements IDSLField.Value
             Get
+                If TrueText <> "" Then Return If(Checked, TrueText, FalseText)
                 Return If(Checked, "1", "0")
             End Get
             Set(v As String)
-                Checked = (Val(v) <> 0)
+                Checked = If(TrueText <> "", Trim(v) = TrueText, Val(v) <> 0)
             End Set
         End Property
         Public Sub RaiseChk(ByRef chk As String, ByRef ret As Short) Implements IDSLField.RaiseChk

@@ -148,10 +148,11 @@ insert into xuserlistdet (userid, listid, custid) values
   ('SYSADMIN', 'OVERDUE', 'C005'),
   ('JSMITH', 'CALLS', 'C001');
 
--- A letter (DO) and an e-mail (EM) template: plain-text files in the host folder's Templates,
+-- Letter (DO) and e-mail (EM) templates: plain-text files in the host folder's Templates,
 -- with {Bookmark} and ~BOOKMARK~ marks, and the data field each mark takes.
 insert into xtempl (templid, templdesc, templtype, templtarget, templpath) values
   ('REMIND', 'Payment reminder letter', 'DO', '%', :'host' || 'Templates/Reminder.txt'),
+  ('PASTDUE', 'Past due invoice letter', 'DO', '%', :'host' || 'Templates/PastDue.txt'),
   ('STMT', 'Statement e-mail', 'EM', '%', :'host' || 'Templates/Statement.txt');
 
 insert into xtempld (templid, bookmark, datafield) values
@@ -162,6 +163,14 @@ insert into xtempld (templid, bookmark, datafield) values
   ('REMIND', 'Balance', 'CBAL'),
   ('REMIND', 'DueBy', '15DAYS'),
   ('REMIND', 'User', 'USERNAME'),
+  ('PASTDUE', 'CoName', 'CONAME'),
+  ('PASTDUE', 'Attn', 'ATTN'),
+  ('PASTDUE', 'RefNbr', 'REFNBR'),
+  ('PASTDUE', 'DocDate', 'DOCDATE'),
+  ('PASTDUE', 'DueDate', 'DUEDATE'),
+  ('PASTDUE', 'Balance', 'CURRBAL'),
+  ('PASTDUE', 'DueBy', '30DAYS'),
+  ('PASTDUE', 'User', 'USERNAME'),
   ('STMT', 'SALUTATION', 'CUBSAL'),
   ('STMT', 'BALANCE', 'CBAL'),
   ('STMT', 'DUEBY', '30DAYS'),

@@ -6,9 +6,12 @@ Imports XC14400.Global_Renamed
 <Collection("Screens")>
 Public Class CollectionsTests
 
-    ''' <summary>Opens the screen as the sample's user, whose work list has an action due, and shows a customer.</summary>
-    Private Function OpenCustomer(Optional customer As String = "C001") As XC14400.Form1
-        Dim form As XC14400.Form1 = Open(Of XC14400.Form1)()
+    ''' <summary>
+    ''' Opens the screen as the program does, as its default instance (the notes reload it there), as
+    ''' the sample's user, whose work list has an action due, and shows a customer.
+    ''' </summary>
+    Friend Shared Function OpenCustomer(Optional customer As String = "C001") As XC14400.Form1
+        Dim form As XC14400.Form1 = Open(Of XC14400.Form1)(make:=Function() XC14400.My.MyProject.Forms.Form1)
         Assert.Equal("You have items in your worklist.", Answer("OK"))
         Type(form, "cCustID", customer)
         Return form

@@ -4,14 +4,6 @@ Imports Xunit
 <Collection("Screens")>
 Public Class InvoiceTests
 
-    ''' <summary>Opens the screen as the program does, as its default form (the notes reload it there), and shows a customer.</summary>
-    Private Function OpenCustomer(customer As String) As XC14400.Form1
-        Dim form As XC14400.Form1 = Open(Of XC14400.Form1)(make:=Function() XC14400.My.MyProject.Forms.Form1)
-        Assert.Equal("You have items in your worklist.", Answer("OK"))
-        Type(form, "cCustID", customer)
-        Return form
-    End Function
-
     Private Function Docs(form As XC14400.Form1) As List(Of String)
         Dim i As Integer = Run(Function() form.Spread1.Columns("cRefNbr_2").Index)
         Return Lines(form, "Spread1").Select(Function(l) l(i)).ToList()
@@ -45,7 +37,7 @@ Public Class InvoiceTests
     <Fact>
     Public Sub PrintInvoicesPrintsEachTickedDocumentButPaymentsWithItsOriginsReportAndNotesIt()
         ClearReports()
-        Dim form As XC14400.Form1 = OpenCustomer("C003")
+        Dim form As XC14400.Form1 = CollectionsTests.OpenCustomer("C003")
         Type(form, "cIncludeApps", "1")
         Click(form, "cmdRefresh")
         For Each doc As String In {"000350", "000360", "000370", "000380", "000390", "000395"}
@@ -68,7 +60,7 @@ Public Class InvoiceTests
     Public Sub NoPrintsNothingAndAnOrderInvoiceWithoutItsShipperIsNeitherPrintedNorNoted()
         Rows("insert into ardoc (custid, doctype, refnbr, cpnyid, batnbr, docbal, opendoc, rlsed) values ('C003', 'IN', '000365', '0010', '000020', 40, 1, 1) returning 1")
         ClearReports()
-        Dim form As XC14400.Form1 = OpenCustomer("C003")
+        Dim form As XC14400.Form1 = CollectionsTests.OpenCustomer("C003")
         Pick(form, "000365", True)
         Pick(form, "000350", True)
         Dim before As String() = Printed()
@@ -86,7 +78,7 @@ Public Class InvoiceTests
     <Fact>
     Public Sub PrintPreviewRunsTheCurrentDocumentsReportChosenByTheProgramThatMadeIt()
         ClearReports()
-        Dim form As XC14400.Form1 = OpenCustomer("C003")
+        Dim form As XC14400.Form1 = CollectionsTests.OpenCustomer("C003")
         Pick(form, "000380")
         Click(form, "cmdPrintPreview")
         Assert.Equal({"", "{SMInvoice.RefNbr} ='000380'"}, Report("SN650"))
@@ -99,7 +91,7 @@ Public Class InvoiceTests
     <Fact>
     Public Sub AProjectInvoicesFormatIsItsBillingCodesReportOtherwiseBI010WithTheFixedWidthSelection()
         ClearReports()
-        Dim form As XC14400.Form1 = OpenCustomer("C003")
+        Dim form As XC14400.Form1 = CollectionsTests.OpenCustomer("C003")
         Try
             Pick(form, "000370")
             Click(form, "cmdPrintPreview")
@@ -119,7 +111,7 @@ Public Class InvoiceTests
     <Fact>
     Public Sub WriteOffDrivesTheWriteOffScreenToZeroTheBalanceNotesItAndReloadsTheDocuments()
         Rows("insert into ardoc (custid, doctype, refnbr, cpnyid, batnbr, docbal, curydocbal, opendoc, rlsed) values ('C003', 'IN', '000398', '0010', '000011', 12.5, 12.5, 1, 1) returning 1")
-        Dim form As XC14400.Form1 = OpenCustomer("C003")
+        Dim form As XC14400.Form1 = CollectionsTests.OpenCustomer("C003")
         Pick(form, "000398")
         Click(form, "cbWriteOff")
         Assert.Equal("Are you sure you would like to write-off the open balance of $ 12.5 for Invoice #000398 ?", Answer("Yes"))
@@ -131,7 +123,7 @@ Public Class InvoiceTests
 
     <Fact>
     Public Sub AWriteOffAnsweredNoOrOfADocumentTheWriteOffScreenCannotFindWritesNothingOff()
-        Dim form As XC14400.Form1 = OpenCustomer("C003")
+        Dim form As XC14400.Form1 = CollectionsTests.OpenCustomer("C003")
         Type(form, "cIncludeApps", "1")
         Click(form, "cmdRefresh")
         Pick(form, "000395")

@@ -23,9 +23,7 @@ Public Class LetterTests
 
     ''' <summary>Opens the screen as its default instance (the notes reload it there) on C001 and a document's line.</summary>
     Private Function OpenDocument(row As Integer) As XC14400.Form1
-        Dim form As XC14400.Form1 = Open(Of XC14400.Form1)(make:=Function() XC14400.My.MyProject.Forms.Form1)
-        Assert.Equal("You have items in your worklist.", Answer("OK"))
-        Type(form, "cCustID", "C001")
+        Dim form As XC14400.Form1 = CollectionsTests.OpenCustomer()
         Line(form, "Spread1", row)
         Return form
     End Function

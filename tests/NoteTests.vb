@@ -4,17 +4,6 @@ Imports Xunit
 <Collection("Screens")>
 Public Class NoteTests
 
-    ''' <summary>
-    ''' Opens the screen as the program does, as its default instance (the notes and the work list
-    ''' reach the screen as Form1), and shows a customer.
-    ''' </summary>
-    Private Function OpenCustomer(customer As String) As XC14400.Form1
-        Dim form As XC14400.Form1 = Open(Of XC14400.Form1)(make:=Function() XC14400.My.MyProject.Forms.Form1)
-        Assert.Equal("You have items in your worklist.", Answer("OK"))
-        Type(form, "cCustID", customer)
-        Return form
-    End Function
-
     ''' <summary>Open actions of a customer's notes: line, text, action description, due date, user.</summary>
     Private Sub GiveActions(customer As String, ParamArray actions As Object()())
         For Each a As Object() In actions
@@ -46,7 +35,7 @@ Public Class NoteTests
     Public Sub AddNoteSavesTheNoteWithTheSetupsOrAnotherActiveActionAndCompletesTheUsersOpenActions()
         Rows("update xarcolpalsetup set defaddaction = 'CALL' returning 1")
         GiveActions("C001", {"901", "Mine", "Call", 20250101, "SYSADMIN"}, {"902", "Hers", "Call", 20250101, "JSMITH"})
-        Dim form As XC14400.Form1 = OpenCustomer("C001")
+        Dim form As XC14400.Form1 = CollectionsTests.OpenCustomer("C001")
         Type(form, "cContactID_0", "JCARTER")
         Type(form, "txtNewNote", "Spoke to John about the November invoice.")
         Click(form, "Button_AddNote")
@@ -71,7 +60,7 @@ Public Class NoteTests
     <Fact>
     Public Sub AddNoteWantsTheTextAndRefusesACustomerWithMoreThan20NotesWhileUnregistered()
         Rows("insert into xcollectornotes (custid, notelinenbr, notetext1, status) select 'C004', n::varchar, 'Note ' || n, 'O' from generate_series(101, 121) n returning 1")
-        Dim form As XC14400.Form1 = OpenCustomer("C003")
+        Dim form As XC14400.Form1 = CollectionsTests.OpenCustomer("C003")
         Click(form, "Button_AddNote")
         Assert.Equal("Please enter the note text first.", Answer("OK"))
         Type(form, "cCustID", "C004")
@@ -87,7 +76,7 @@ Public Class NoteTests
     Public Sub ANoteAssociatedWithAllSelectedInvoicesGoesToEachAndCompletesTheirActionsOnly()
         GiveActions("C001", {"801", "For the invoice", "Call", 20250101, "SYSADMIN"}, {"802", "For the customer", "Call", 20250101, "SYSADMIN"})
         Rows("update xcollectornotes set refnbr = '000102' where custid = 'C001' and notelinenbr = '801' returning 1")
-        Dim form As XC14400.Form1 = OpenCustomer("C001")
+        Dim form As XC14400.Form1 = CollectionsTests.OpenCustomer("C001")
         For Each i As Integer In {1, 2}
             Line(form, "Spread1", i)
             Type(form, "cPrintInvoice_1", "1")
@@ -108,7 +97,7 @@ Public Class NoteTests
     Public Sub EditNoteOpensWithTheCurrentNoteAndSavesItOnOkOnly()
         GiveActions("C003", {"601", "Wiring invoice queried.", "Call", 20250101, "SYSADMIN"})
         Dim saved As Func(Of Object) = Function() Scalar("select notetext1 from xcollectornotes where custid = 'C003' and notelinenbr = '601'")
-        Dim form As XC14400.Form1 = OpenCustomer("C003")
+        Dim form As XC14400.Form1 = CollectionsTests.OpenCustomer("C003")
         PickNote(form, "601")
         Click(form, "cmdEdit")
         Dim edit As Form = OpenMessage()
@@ -132,7 +121,7 @@ Public Class NoteTests
     Public Sub DeleteNoteDeletesTheCurrentNoteOfTheCustomerOnlyAndWantsANoteSelected()
         GiveActions("C003", {"602", "To be deleted.", "Call", 20250101, "SYSADMIN"})
         GiveActions("C004", {"602", "Another customer's.", "Call", 20250101, "SYSADMIN"})
-        Dim form As XC14400.Form1 = OpenCustomer("C003")
+        Dim form As XC14400.Form1 = CollectionsTests.OpenCustomer("C003")
         PickNote(form, "602")
         Click(form, "cmdDelNote")
         Assert.Equal({"C004"}, Rows("select custid from xcollectornotes where notelinenbr = '602'").Select(Function(r) r(0)))
@@ -161,7 +150,7 @@ Public Class NoteTests
         GiveActions("C005", {"701", "Banquet invoice overdue.", "Call about the banquet", 20250102, "KLEE"}, {"702", "Later.", "Call next year", 20991231, "KLEE"})
         GiveActions("C004", {"701", "Farm invoice.", "Call the farm", 20250103, "TGRAY"})
         GiveActions("C003", {"701", "Nobody's customer.", "Call Cole", 20250104, "SYSADMIN"})
-        Dim form As XC14400.Form1 = OpenCustomer("C001")
+        Dim form As XC14400.Form1 = CollectionsTests.OpenCustomer("C001")
         Dim list As Form = OpenWorkList(form)
         Dim column As Func(Of String, String()) = Function(name) CollectionsTests.Column(list, "Spread3", name)
         Assert.Contains("C002", column("cWLCustomer"))
@@ -185,7 +174,7 @@ Public Class NoteTests
     Public Sub GetCurrentLoadsTheActionsCustomerAndCompleteActionClosesItOnYes()
         GiveKLee()
         GiveActions("C005", {"711", "Promised a cheque.", "Call about the cheque", 20250105, "KLEE"})
-        Dim form As XC14400.Form1 = OpenCustomer("C001")
+        Dim form As XC14400.Form1 = CollectionsTests.OpenCustomer("C001")
         Dim list As Form = OpenWorkList(form)
         Type(list, "cWLUserID", "KLEE")
         Dim pick As Action = Sub() Line(list, "Spread3", Array.IndexOf(CollectionsTests.Column(list, "Spread3", "cWLActionDesc"), "Call about the cheque"))

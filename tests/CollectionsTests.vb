@@ -39,7 +39,7 @@ Public Class CollectionsTests
         Dim form As XC14400.Form1 = OpenCustomer()
         Assert.Equal({"Acme Supply Co", "Accounts Payable", "2175550102"}, {Value(form, "cName"), Value(form, "cAttn"), Value(form, "cPhone")})
         Assert.Equal("PO Box 100", bUnboundContact.Addr1)
-        Assert.Equal({"750", "1300", "800", "300", "0", "28"}, {"cCurrBal", "cAgeBal00", "cAgeBal01", "cAgeBal02", "cAgeBal04", "cAvgDaysToPay"}.Select(Function(n) Value(form, n)))
+        Assert.Equal({"750", "250", "200", "0", "300", "28"}, {"cCurrBal", "cAgeBal00", "cAgeBal01", "cAgeBal02", "cAgeBal04", "cAvgDaysToPay"}.Select(Function(n) Value(form, n)))
         Assert.Equal({2S, 500.0}, {CObj(bMyar_balances.recordcount), bMyCpnyar_balances.currbal})
         Assert.Equal({"000101", "000102", "000103", "000201"}, Docs(form))
         Assert.Equal({"4", "3", "2"}, Column(form, "Spread2", "cNoteLineNbr_1"))

@@ -26,21 +26,15 @@ Namespace Microsoft.Dynamics.SL.ObjectModel
     End Class
 
     ''' <summary>A host screen started for automation; its controls are set and read by name.</summary>
-    Public Class SIVApplication
+    Public MustInherit Class SIVApplication
         Public Event Message As MessageEventHandler
         Public Property Visible As Boolean = True
 
-        Public Overridable Function Controls(name As String) As SIVControl
-            Throw New NotImplementedException()
-        End Function
+        Public MustOverride Function Controls(name As String) As SIVControl
 
-        Public Overridable Function First(level As String) As sivRecordFound
-            Throw New NotImplementedException()
-        End Function
+        Public MustOverride Function First(level As String) As sivRecordFound
 
-        Public Overridable Function [Next](level As String) As sivRecordFound
-            Throw New NotImplementedException()
-        End Function
+        Public MustOverride Function [Next](level As String) As sivRecordFound
 
         Public Overridable Sub Quit()
         End Sub

@@ -58,10 +58,10 @@ insert into XARCOLPALSETUP (crtd_datetime, crtd_prog, crtd_user, defaddaction, d
   (20260101, 'XC14700', 'SYSADMIN', 'CALL', '');
 
 insert into AR_Balances (custid, cpnyid, currbal, agebal00, agebal01, agebal02, agebal03, agebal04, avgdaytopay) values
-  ('C001', '0010', 500, 1200, 800, 300, 0, 0, 35),
-  ('C001', '0020', 250, 100, 0, 0, 0, 0, 21),
-  ('C002', '0010', 0, 0, 0, 0, 450, 150, 62),
-  ('C003', '0010', 1000, 300, 0, 0, 0, 0, 15),
+  ('C001', '0010', 500, 0, 200, 0, 0, 300, 35),
+  ('C001', '0020', 250, 250, 0, 0, 0, 0, 21),
+  ('C002', '0010', 600, 0, 0, 0, 450, 150, 62),
+  ('C003', '0010', 1000, 1000, 0, 0, 0, 0, 15),
   ('C005', '0010', 0, 0, 0, 0, 0, 900, 120);
 
 insert into ARDoc (custid, doctype, refnbr, cpnyid, batnbr, batseq, docdate, duedate, origdocamt, docbal, curyid,

@@ -17,20 +17,14 @@ Public Class CollectionsTests
         Return form
     End Function
 
-    ''' <summary>Clicks a check box or option button.</summary>
-    Private Sub Choose(form As Form, name As String)
-        Dim c As Control = Field(form, name)
-        Post(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty}))
-        Settle()
-    End Sub
-
     Friend Shared Function Column(form As Form, grid As String, name As String) As String()
         Dim g As DataGridView = DirectCast(Field(form, grid), DataGridView)
         Dim i As Integer = Run(Function() g.Columns(name).Index)
         Return Lines(form, grid).Select(Function(l) l(i)).ToArray()
     End Function
 
-    Private Function Docs(form As Form) As String()
+    ''' <summary>The reference numbers of the document grid's lines.</summary>
+    Friend Shared Function Docs(form As Form) As String()
         Return Column(form, "Spread1", "cRefNbr_2")
     End Function
 

@@ -37,7 +37,7 @@ Public Class ContactTests
         Assert.Equal("PO Box 100", Value(form, "lblAddr1"))
         Assert.Equal("ap@acme.example", Value(form, "lblEmail"))
         ' The button is hidden for Bill To; its click still reaches the handler.
-        Post(Sub() GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.cmbAdd, {EventArgs.Empty}))
+        Choose(form, "cmbAdd")
         Assert.Contains("not implemeneted for Address Type of Bill To", Answer("OK"))
         Close(form)
     End Sub

@@ -4,14 +4,9 @@ Imports Xunit
 <Collection("Screens")>
 Public Class InvoiceTests
 
-    Private Function Docs(form As XC14400.Form1) As List(Of String)
-        Dim i As Integer = Run(Function() form.Spread1.Columns("cRefNbr_2").Index)
-        Return Lines(form, "Spread1").Select(Function(l) l(i)).ToList()
-    End Function
-
     ''' <summary>Goes to a document's line, and ticks it for printing when asked.</summary>
     Private Sub Pick(form As XC14400.Form1, refNbr As String, Optional tick As Boolean = False)
-        Line(form, "Spread1", Docs(form).IndexOf(refNbr))
+        Line(form, "Spread1", Array.IndexOf(CollectionsTests.Docs(form), refNbr))
         If tick Then Type(form, "cPrintInvoice_1", "1")
     End Sub
 
@@ -24,11 +19,6 @@ Public Class InvoiceTests
         Return {lines(1).Substring(8), lines(2).Substring(11)}
     End Function
 
-    Private Sub ClearReports()
-        IO.Directory.CreateDirectory(HostFolder() & "print")
-        Array.ForEach(IO.Directory.GetFiles(HostFolder() & "print"), AddressOf IO.File.Delete)
-    End Sub
-
     ''' <summary>The notes of printed invoices of C003, up to " printed on".</summary>
     Private Function Printed() As String()
         Return Rows("select notetext1 from xcollectornotes where custid = 'C003' and notetext1 like '% printed on %' order by notelinenbr::integer").Select(Function(r) CStr(r(0)).Split({" printed on "}, StringSplitOptions.None)(0)).ToArray()
@@ -36,7 +26,7 @@ Public Class InvoiceTests
 
     <Fact>
     Public Sub PrintInvoicesPrintsEachTickedDocumentButPaymentsWithItsOriginsReportAndNotesIt()
-        ClearReports()
+        Empty("print")
         Dim form As XC14400.Form1 = CollectionsTests.OpenCustomer("C003")
         Type(form, "cIncludeApps", "1")
         Click(form, "cmdRefresh")
@@ -59,14 +49,14 @@ Public Class InvoiceTests
     <Fact>
     Public Sub NoPrintsNothingAndAnOrderInvoiceWithoutItsShipperIsNeitherPrintedNorNoted()
         Rows("insert into ardoc (custid, doctype, refnbr, cpnyid, batnbr, docbal, opendoc, rlsed) values ('C003', 'IN', '000365', '0010', '000020', 40, 1, 1) returning 1")
-        ClearReports()
+        Empty("print")
         Dim form As XC14400.Form1 = CollectionsTests.OpenCustomer("C003")
         Pick(form, "000365", True)
         Pick(form, "000350", True)
         Dim before As String() = Printed()
         Click(form, "cmdPrintInvoices")
         Answer("No")
-        Assert.Empty(IO.Directory.GetFiles(HostFolder() & "print"))
+        Assert.Empty(Written("print"))
         Assert.Equal(before, Printed())
         Click(form, "cmdPrintInvoices")
         Answer("Yes")
@@ -77,7 +67,7 @@ Public Class InvoiceTests
 
     <Fact>
     Public Sub PrintPreviewRunsTheCurrentDocumentsReportChosenByTheProgramThatMadeIt()
-        ClearReports()
+        Empty("print")
         Dim form As XC14400.Form1 = CollectionsTests.OpenCustomer("C003")
         Pick(form, "000380")
         Click(form, "cmdPrintPreview")
@@ -90,7 +80,7 @@ Public Class InvoiceTests
 
     <Fact>
     Public Sub AProjectInvoicesFormatIsItsBillingCodesReportOtherwiseBI010WithTheFixedWidthSelection()
-        ClearReports()
+        Empty("print")
         Dim form As XC14400.Form1 = CollectionsTests.OpenCustomer("C003")
         Try
             Pick(form, "000370")
@@ -117,7 +107,7 @@ Public Class InvoiceTests
         Assert.Equal("Are you sure you would like to write-off the open balance of $ 12.5 for Invoice #000398 ?", Answer("Yes"))
         Assert.Equal(New Object() {0.0, 0S}, Rows("select docbal, opendoc from ardoc where refnbr = '000398'")(0))
         Assert.StartsWith("Writeoff of $ 12.5 created on", CStr(Scalar("select notetext1 from xcollectornotes where custid = 'C003' and refnbr = '000398'")))
-        Assert.DoesNotContain("000398", Docs(form))
+        Assert.DoesNotContain("000398", CollectionsTests.Docs(form))
         Close(form)
     End Sub
 

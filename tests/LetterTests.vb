@@ -10,9 +10,8 @@ Public Class LetterTests
     Private ReadOnly Notes As String() = Rows("select custid || '/' || notelinenbr from xcollectornotes").Select(Function(r) CStr(r(0))).ToArray()
 
     Public Sub New()
-        For Each folder As String In {"print", "outbox"}
-            If IO.Directory.Exists(HostFolder() & folder) Then IO.Directory.Delete(HostFolder() & folder, True)
-        Next
+        Empty("print")
+        Empty("outbox")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -34,12 +33,6 @@ Public Class LetterTests
         Dim gen As Form = OpenMessage()
         Type(gen, "cDocTemplate", template)
         Return gen
-    End Function
-
-    ''' <summary>The texts of the files that the stand-ins wrote into a host folder, by name.</summary>
-    Private Function Written(folder As String) As String()
-        If Not IO.Directory.Exists(HostFolder() & folder) Then Return {}
-        Return IO.Directory.GetFiles(HostFolder() & folder).OrderBy(Function(f) f).Select(AddressOf IO.File.ReadAllText).ToArray()
     End Function
 
     ''' <summary>The texts of the notes that the test added.</summary>

@@ -36,16 +36,6 @@ Public Class ListLetterTests
         Empty("garrobex")
     End Sub
 
-    Private Sub Empty(folder As String)
-        If IO.Directory.Exists(HostFolder() & folder) Then IO.Directory.Delete(HostFolder() & folder, True)
-    End Sub
-
-    ''' <summary>The texts of the files that the stand-ins wrote into a host folder, by name.</summary>
-    Private Function Written(folder As String) As String()
-        If Not IO.Directory.Exists(HostFolder() & folder) Then Return {}
-        Return IO.Directory.GetFiles(HostFolder() & folder).OrderBy(Function(f) f).Select(AddressOf IO.File.ReadAllText).ToArray()
-    End Function
-
     Private Function Notes() As List(Of Object())
         Return Rows("select custid, notetext1 from xcollectornotes where actiondesc = 'eMail created.' order by custid, notelinenbr")
     End Function

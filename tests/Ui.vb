@@ -182,6 +182,13 @@ Public Module Ui
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Clicks a check box, option button or button, also one that is hidden.</summary>
+    Public Sub Choose(form As Form, name As String)
+        Dim c As Control = Field(form, name)
+        Post(Sub() Click(c))
+        Settle()
+    End Sub
+
     Public Sub Click(form As Form, name As String)
         Dim c As Control = Field(form, name)
         Post(Sub() DirectCast(c, Button).PerformClick())
@@ -191,6 +198,17 @@ Public Module Ui
     ''' <summary>The host's install folder, from its registry value.</summary>
     Public Function HostFolder() As String
         Return CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\Microsoft\DynamicsSL").GetValue("ParentDirectory"))
+    End Function
+
+    ''' <summary>Empties a folder of the host's that the stand-ins write into.</summary>
+    Public Sub Empty(folder As String)
+        If IO.Directory.Exists(HostFolder() & folder) Then IO.Directory.Delete(HostFolder() & folder, True)
+    End Sub
+
+    ''' <summary>The texts of the files that the stand-ins wrote into a host folder, by name.</summary>
+    Public Function Written(folder As String) As String()
+        If Not IO.Directory.Exists(HostFolder() & folder) Then Return {}
+        Return IO.Directory.GetFiles(HostFolder() & folder).OrderBy(Function(f) f).Select(AddressOf IO.File.ReadAllText).ToArray()
     End Function
 
     '---- the database

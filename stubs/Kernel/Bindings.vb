@@ -523,6 +523,17 @@ Namespace Solomon.Kernel
             Return dir.TrimEnd("\"c, "/"c) & "/"
         End Function
 
+        ''' <summary>The first free name-N.txt in a folder of the host's, which is made when missing.</summary>
+        Public Function NewHostFile(folder As String, name As String) As String
+            Dim dir As String = HostFolder() & folder & "/"
+            IO.Directory.CreateDirectory(dir)
+            Dim n As Integer = 1
+            While IO.File.Exists(dir & name & "-" & n & ".txt")
+                n += 1
+            End While
+            Return dir & name & "-" & n & ".txt"
+        End Function
+
         ''' <summary>
         ''' The report runner: its parameters are values each followed by a switch (/RUN, /FORMAT,
         ''' /WHERE, /EXPFILENAME, /EXPFORMAT, /PSCRN). It writes a plain file naming the report,

@@ -44,13 +44,7 @@ Namespace Microsoft.Office.Interop.Outlook
 
         ''' <summary>Writes the mail as the outbox's next mail-N.txt.</summary>
         Private Sub Write(how As String)
-            Dim folder As String = Solomon.Kernel.Bindings.HostFolder() & "outbox/"
-            IO.Directory.CreateDirectory(folder)
-            Dim n As Integer = 1
-            While IO.File.Exists(folder & "mail-" & n & ".txt")
-                n += 1
-            End While
-            IO.File.WriteAllText(folder & "mail-" & n & ".txt", how & vbLf & "To: " & String.Join("; ", Recipients.Addresses) & vbLf &
+            IO.File.WriteAllText(Solomon.Kernel.Bindings.NewHostFile("outbox", "mail"), how & vbLf & "To: " & String.Join("; ", Recipients.Addresses) & vbLf &
                 "Subject: " & Subject & vbLf & "Importance: " & Importance & vbLf & "Attachments: " & String.Join("; ", Attachments.Names) & vbLf & vbLf & Body)
         End Sub
     End Class

@@ -61,14 +61,7 @@ Namespace Microsoft.Office.Interop.Word
 
         ''' <summary>Prints into the host's print folder as the template's name and the first free number.</summary>
         Public Sub PrintOut()
-            Dim folder As String = Solomon.Kernel.Bindings.HostFolder() & "print/"
-            IO.Directory.CreateDirectory(folder)
-            Dim name As String = IO.Path.GetFileNameWithoutExtension(Template.Replace("\"c, "/"c))
-            Dim n As Integer = 1
-            While IO.File.Exists(folder & name & "-" & n & ".txt")
-                n += 1
-            End While
-            IO.File.WriteAllText(folder & name & "-" & n & ".txt", Content())
+            IO.File.WriteAllText(Solomon.Kernel.Bindings.NewHostFile("print", IO.Path.GetFileNameWithoutExtension(Template.Replace("\"c, "/"c))), Content())
         End Sub
 
         Public Sub SaveAs(Optional FileName As Object = Nothing)

@@ -87,7 +87,7 @@ Public Class ActionTests
         Line(form, "Spread2", 0)
         Type(form, "cUserID", "NOBODY")
         Assert.Contains("NOBODY", Answer("OK"))
-        Run(Sub() form.cUserID.Text = "")
+        Type(form, "cUserID", "JSMITH")
         Close(form)
     End Sub
 

@@ -97,6 +97,24 @@ Public Class CollectionsTests
     End Sub
 
     <Fact>
+    Public Sub AFilterValueNotOfTheFieldsTypeIsReplacedAndEachChangeFiltersAtOnce()
+        Dim form As XC14400.Form1 = OpenCustomer()
+        Type(form, "cDocField", "PROJECTID")
+        Type(form, "cValue", "P100")
+        Assert.Equal({"000101", "000103"}, Docs(form))
+        Type(form, "cDocField", "USER3")
+        Assert.Equal("", Value(form, "cValue"))
+        Type(form, "cValue", "abc")
+        Assert.Equal("Value must be a number!", Answer("OK"))
+        Assert.Equal({"0", "000201"}, {Value(form, "cValue"), String.Join(",", Docs(form))})
+        Type(form, "cDocField", "USER7")
+        Type(form, "cValue", "xyz")
+        Assert.Equal("Value must be a valid date!", Answer("OK"))
+        Assert.Equal("1/1/1900", Value(form, "cValue"))
+        Close(form)
+    End Sub
+
+    <Fact>
     Public Sub AProjectFilterLooksUpOnlyTheCustomersProjects()
         Dim form As XC14400.Form1 = OpenCustomer()
         Type(form, "cDocField", "USER1")

@@ -10,13 +10,13 @@ Public Class InvoiceTests
         If tick Then Type(form, "cPrintInvoice_1", "1")
     End Sub
 
-    ''' <summary>What the report runner was given for a report (format and selection), or Nothing.</summary>
-    Private Function Report(name As String) As String()
-        Dim file As String = HostFolder() & "print/" & name & ".txt"
+    ''' <summary>What the report runner was given for a report's run (format, selection and output), or Nothing.</summary>
+    Private Function Report(name As String, Optional run As Integer = 1) As String()
+        Dim file As String = HostFolder() & "print/" & name & "-" & run & ".txt"
         If Not IO.File.Exists(file) Then Return Nothing
         Dim lines As String() = IO.File.ReadAllLines(file)
         Assert.Equal("Report: " & name, lines(0))
-        Return {lines(1).Substring(8), lines(2).Substring(11)}
+        Return {lines(1).Substring(8), lines(2).Substring(11), lines(4).Substring(8)}
     End Function
 
     ''' <summary>The notes of printed invoices of C003, up to " printed on".</summary>
@@ -36,11 +36,11 @@ Public Class InvoiceTests
         Dim before As Integer = Printed().Length
         Click(form, "cmdPrintInvoices")
         Assert.Equal("Print selected invoices?", Answer("Yes"))
-        Assert.Equal({"08760INV", "{ardoc.refnbr} = '000350'"}, Report("08760"))
-        Assert.Equal({"40680", "CPNYID[0010]SHIPPERID[SH003360]NO_AUTO_ADVANCE[1]PTR[]"}, Report("40680"))
-        Assert.Equal({"BI450", "{PJBILLCH.project} = 'P400'  AND {PJBILLCH.appnbr} = '3'"}, Report("BI450"))
-        Assert.Equal({"", "{SMInvoice.refnbr} = '000380'"}, Report("SN650"))
-        Assert.Equal({"", "{SMInvoice.refnbr} = '000390'"}, Report("SD650"))
+        Assert.Equal({"08760INV", "{ardoc.refnbr} = '000350'", "printer"}, Report("08760"))
+        Assert.Equal({"40680", "CPNYID[0010]SHIPPERID[SH003360]NO_AUTO_ADVANCE[1]PTR[]", "printer"}, Report("40680"))
+        Assert.Equal({"BI450", "{PJBILLCH.project} = 'P400'  AND {PJBILLCH.appnbr} = '3'", "printer"}, Report("BI450"))
+        Assert.Equal({"", "{SMInvoice.refnbr} = '000380'", "printer"}, Report("SN650"))
+        Assert.Equal({"", "{SMInvoice.refnbr} = '000390'", "printer"}, Report("SD650"))
         Assert.Equal({"AR Invoice #000350", "OM Invoice #000360", "BI Invoice #000370", "SN Invoice #000380", "SD Invoice #000390"}, Printed().Skip(before))
         Assert.Equal(CLng(Scalar("select count(*) from xcollectornotes where custid = 'C003' and status = 'O'")), Lines(form, "Spread2").Count)
         Close(form)
@@ -66,15 +66,27 @@ Public Class InvoiceTests
     End Sub
 
     <Fact>
+    Public Sub EachInvoicePrintedIsARunOfItsOwn()
+        Empty("print")
+        Dim form As XC14400.Form1 = CollectionsTests.OpenCustomer("C001")
+        Pick(form, "000101", True)
+        Pick(form, "000102", True)
+        Click(form, "cmdPrintInvoices")
+        Answer("Yes")
+        Assert.Equal({({"08760INV", "{ardoc.refnbr} = '000101'", "printer"}), ({"08760INV", "{ardoc.refnbr} = '000102'", "printer"})}, {Report("08760"), Report("08760", 2)})
+        Close(form)
+    End Sub
+
+    <Fact>
     Public Sub PrintPreviewRunsTheCurrentDocumentsReportChosenByTheProgramThatMadeIt()
         Empty("print")
         Dim form As XC14400.Form1 = CollectionsTests.OpenCustomer("C003")
         Pick(form, "000380")
         Click(form, "cmdPrintPreview")
-        Assert.Equal({"", "{SMInvoice.RefNbr} ='000380'"}, Report("SN650"))
+        Assert.Equal({"", "{SMInvoice.RefNbr} ='000380'", "screen"}, Report("SN650"))
         Pick(form, "000360")
         Click(form, "cmdPrintPreview")
-        Assert.Equal({"40680", "CPNYID[0010]SHIPPERID[SH003360]NO_AUTO_ADVANCE[1]PTR[]"}, Report("40680"))
+        Assert.Equal({"40680", "CPNYID[0010]SHIPPERID[SH003360]NO_AUTO_ADVANCE[1]PTR[]", "screen"}, Report("40680"))
         Close(form)
     End Sub
 
@@ -85,13 +97,13 @@ Public Class InvoiceTests
         Try
             Pick(form, "000370")
             Click(form, "cmdPrintPreview")
-            Assert.Equal({"BI450", "{PJBILLCH.project} = 'P400'  AND {PJBILLCH.appnbr} = '3'"}, Report("BI450"))
+            Assert.Equal({"BI450", "{PJBILLCH.project} = 'P400'  AND {PJBILLCH.appnbr} = '3'", "screen"}, Report("BI450"))
             Rows("update pjbill set inv_format_cd = 'NONE' where project = 'P400' returning 1")
             Click(form, "cmdPrintPreview")
-            Assert.Equal({"BI010", "I012/01/2026RD00370    00001D000370        B211/01/202611/30/202600/00/0000P400"}, Report("BI010"))
+            Assert.Equal({"BI010", "I012/01/2026RD00370    00001D000370        B211/01/202611/30/202600/00/0000P400", "screen"}, Report("BI010"))
             Rows("update pjbill set inv_format_cd = 'STD' where project = 'P400' returning 1")
             Click(form, "cmdPrintPreview")
-            Assert.Equal({"BI020", "I112/01/2026RD00370    00001D000370        B211/01/202611/30/202600/00/0000P400"}, Report("BI020"))
+            Assert.Equal({"BI020", "I112/01/2026RD00370    00001D000370        B211/01/202611/30/202600/00/0000P400", "screen"}, Report("BI020"))
         Finally
             Rows("update pjbill set inv_format_cd = 'PROG' where project = 'P400' returning 1")
         End Try

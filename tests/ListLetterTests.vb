@@ -74,7 +74,7 @@ Public Class ListLetterTests
         Dim mail As String = Written("outbox").Single()
         Assert.StartsWith("Sent" & vbLf & "To: ap@acme.example" & vbLf & "Subject: Payment Collection Inquiry" & vbLf & "Importance: 2" & vbLf & "Attachments: stmtReport_C001.pdf" & vbLf, mail)
         Assert.Contains(vbCrLf & "Your balance with us is " & FormatCurrency(750) & ". Please pay it by " & Date.Today.AddDays(30).ToString("MMMM d, yyyy") & "." & vbCrLf, mail)
-        Assert.Equal({"Report: 08600", "Format: ARCOLLECTIONS", "Selection: {AR08600_Wrk.custid} IN ('C001' )", "Export format: 0"}, IO.File.ReadAllLines(HostFolder() & "garrobex/AR Collections/stmtReport_C001.pdf"))
+        Assert.Equal({"Report: 08600", "Format: ARCOLLECTIONS", "Selection: {AR08600_Wrk.custid} IN ('C001' )", "Export format: 0", "Output: " & HostFolder() & "/garrobex/AR Collections/stmtReport_C001.pdf"}, IO.File.ReadAllLines(HostFolder() & "garrobex/AR Collections/stmtReport_C001.pdf"))
         Assert.Equal({({"C001", "eMail created on '" & Today & "' to 'ap@acme.example' by SYSADMIN [Statement Attached]"})}, Notes())
         Close(form)
     End Sub

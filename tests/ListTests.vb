@@ -137,8 +137,8 @@ Public Class ListTests
 
     <Fact>
     Public Sub PrintListRunsTheListReportOnYes()
-        Dim report As String = HostFolder() & "print/XCR91.txt"
-        IO.File.Delete(report)
+        Dim report As String = HostFolder() & "print/XCR91-1.txt"
+        Empty("print")
         Dim form As XC14800.Form1 = OpenScreen()
         Type(form, "cListID", "OVERDUE")
         Click(form, "cmdPrintList")
@@ -146,7 +146,7 @@ Public Class ListTests
         Assert.False(IO.File.Exists(report))
         Click(form, "cmdPrintList")
         Assert.Contains("Print this list?", Answer("Yes"))
-        Assert.Equal({"Report: XCR91", "Format: XCR91", "Selection: {xUserListDet.ListID} ='OVERDUE'", "Export format: "}, IO.File.ReadAllLines(report))
+        Assert.Equal({"Report: XCR91", "Format: XCR91", "Selection: {xUserListDet.ListID} ='OVERDUE'", "Export format: ", "Output: screen"}, IO.File.ReadAllLines(report))
         Close(form)
     End Sub
 

@@ -171,6 +171,20 @@ Public Class NoteTests
     End Sub
 
     <Fact>
+    Public Sub ARefusedUserIsCheckedAgainWhenTheUserShownBeforeIsTypedBack()
+        Dim form As XC14400.Form1 = CollectionsTests.OpenCustomer("C001")
+        Dim list As Form = OpenWorkList(form)
+        Dim customers As String() = CollectionsTests.Column(list, "Spread3", "cWLCustomer")
+        Assert.NotEmpty(customers)
+        Type(list, "cWLUserID", "NOBODY")
+        Assert.Contains("'NOBODY' is not valid", Answer("OK"))
+        Type(list, "cWLUserID", "SYSADMIN")
+        Assert.Equal(customers, CollectionsTests.Column(list, "Spread3", "cWLCustomer"))
+        Close(list)
+        Close(form)
+    End Sub
+
+    <Fact>
     Public Sub GetCurrentLoadsTheActionsCustomerAndCompleteActionClosesItOnYes()
         GiveKLee()
         GiveActions("C005", {"711", "Promised a cheque.", "Call about the cheque", 20250105, "KLEE"})

@@ -80,8 +80,8 @@ Public Class UserListTests
 
     <Fact>
     Public Sub PrintRunsTheListReportForTheUserOnlyOnYes()
-        Dim report As String = HostFolder() & "print/XCR92.txt"
-        IO.File.Delete(report)
+        Dim report As String = HostFolder() & "print/XCR92-1.txt"
+        Empty("print")
         Dim form As XC16700.Form1 = Open(Of XC16700.Form1)()
         Type(form, "cUserID", "JSMITH")
         Click(form, "cmdPrintList")
@@ -89,7 +89,7 @@ Public Class UserListTests
         Assert.False(IO.File.Exists(report))
         Click(form, "cmdPrintList")
         Assert.Contains("Print user's customer list?", Answer("Yes"))
-        Assert.Equal({"Report: XCR92", "Format: XCR92", "Selection: [UserID] = 'JSMITH'", "Export format: "}, IO.File.ReadAllLines(report))
+        Assert.Equal({"Report: XCR92", "Format: XCR92", "Selection: [UserID] = 'JSMITH'", "Export format: ", "Output: screen"}, IO.File.ReadAllLines(report))
         Close(form)
     End Sub
 

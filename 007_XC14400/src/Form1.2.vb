@@ -25,7 +25,7 @@ Partial Friend Class Form1
     End Property
 
     ''------------------------------------------------------------------------------------------------
-    Private Sub cCompare_Chk(ByRef ChkStrg As String, ByRef RetVal As Short)
+    Private Sub cCompare_Chk(ByRef ChkStrg As String, ByRef RetVal As Short) Handles cCompare.ChkEvent
         '**********************************************************************************
         '  Purpose:  Perform Selection Processing
         '
@@ -38,7 +38,7 @@ Partial Friend Class Form1
         cmdRefreshView_Click(cmdRefreshView, New System.EventArgs())
     End Sub
     ''------------------------------------------------------------------------------------------------
-    Private Sub cDocField_Chk(ByRef ChkStrg As String, ByRef RetVal As Short)
+    Private Sub cDocField_Chk(ByRef ChkStrg As String, ByRef RetVal As Short) Handles cDocField.ChkEvent
         '**********************************************************************************
         '  Purpose:  Perform Selection Processing
         '
@@ -72,7 +72,7 @@ Partial Friend Class Form1
         End If
     End Sub
     ''------------------------------------------------------------------------------------------------
-    Private Sub cValue_Chk(ByRef ChkStrg As String, ByRef RetVal As Short)
+    Private Sub cValue_Chk(ByRef ChkStrg As String, ByRef RetVal As Short) Handles cValue.ChkEvent
         '**********************************************************************************
         '  Purpose:  Perform Selection Processing
         '

@@ -170,7 +170,10 @@ Namespace Solomon.Kernel
         ''' <summary>A field left, or a check box or option button clicked: its check when the value changed; False when refused.</summary>
         Public Function Changed(f As IDSLField) As Boolean
             If Showing OrElse Not Shown.ContainsKey(f) OrElse f.Value = Shown(f) Then Return True
-            Return Check(f, f.Value)
+            If Check(f, f.Value) Then Return True
+            ' A refused value is checked again when the field is left, whatever it then holds.
+            Shown(f) = vbNullChar
+            Return False
         End Function
 
         ''' <summary>
@@ -537,7 +540,8 @@ Namespace Solomon.Kernel
         ''' <summary>
         ''' The report runner: its parameters are values each followed by a switch (/RUN, /FORMAT,
         ''' /WHERE, /EXPFILENAME, /EXPFORMAT, /PSCRN). It writes a plain file naming the report,
-        ''' format and selection: the export file when one is named, else one in the print folder.
+        ''' format, selection and output (the screen, the printer or the export file): the export
+        ''' file when one is named, else a new numbered one in the print folder for each run.
         ''' </summary>
         Private Sub RunReport(parms As String)
             Dim parts As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
@@ -547,9 +551,10 @@ Namespace Solomon.Kernel
             Next
             Dim value As Func(Of String, String) = Function(k) If(parts.ContainsKey(k), parts(k), "")
             Dim file As String = value("EXPFILENAME").Replace("\"c, IO.Path.DirectorySeparatorChar)
-            If file = "" Then file = HostFolder() & "print/" & value("RUN") & ".txt"
+            Dim output As String = If(file <> "", file, If(parts.ContainsKey("PSCRN"), "screen", "printer"))
+            If file = "" Then file = NewHostFile("print", value("RUN"))
             IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(file))
-            IO.File.WriteAllText(file, "Report: " & value("RUN") & vbLf & "Format: " & value("FORMAT") & vbLf & "Selection: " & value("WHERE") & vbLf & "Export format: " & value("EXPFORMAT") & vbLf)
+            IO.File.WriteAllText(file, "Report: " & value("RUN") & vbLf & "Format: " & value("FORMAT") & vbLf & "Selection: " & value("WHERE") & vbLf & "Export format: " & value("EXPFORMAT") & vbLf & "Output: " & output & vbLf)
         End Sub
 
         ''' <summary>

@@ -367,7 +367,7 @@ Namespace Solomon.Kernel
         ''' </summary>
         Private Sub Save()
             Dim active As IDSLField = TryCast(Form.ActiveControl, IDSLField)
-            If active IsNot Nothing AndAlso Shown.ContainsKey(active) AndAlso active.Value <> Shown(active) AndAlso Not Check(active, active.Value) Then Return
+            If active IsNot Nothing AndAlso Not Bindings.Changed(active) Then Return
             For Each a As MemArray In Grids.Arrays.Values
                 If a.Grid IsNot Nothing AndAlso Not Grids.LeaveLine(a) Then Return
             Next

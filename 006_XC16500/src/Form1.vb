@@ -183,7 +183,7 @@ cAddressType_Chk_dn:
                 lblState.Text = Trim(sdoADDRESS.bAddress.State)
                 lblZip.Text = Trim(sdoADDRESS.bAddress.Zip)
                 lblFax.Text = Trim(sdoADDRESS.bAddress.Fax)
-                lblEmail.Text = Trim(bxsiaddrext.emailaddr)
+                lblEmail.Text = If(serr2 = NOTFOUND, "", Trim(bxsiaddrext.emailaddr))
 
         End Select
 cAddrID_Chk_dn:
@@ -210,6 +210,14 @@ cAddrID_Chk_dn:
                 lblFax.Text = ""
                 lblEmail.Text = ""
             Else
+                lblSalut.Text = ""
+                lblAddr1.Text = ""
+                lblAddr2.Text = ""
+                lblCity.Text = ""
+                lblState.Text = ""
+                lblZip.Text = ""
+                lblFax.Text = ""
+                lblEmail.Text = ""
                 ' Loading an existing contact does not fire cAddressType_Chk. The lookup, the
                 ' enabled state and the button are therefore set again here from the stored type.
                 ' Name, attention and phone keep their stored values, and only the labels are
@@ -283,7 +291,7 @@ cAddrID_Chk_dn:
                             lblState.Text = Trim(sdoADDRESS.bAddress.State)
                             lblZip.Text = Trim(sdoADDRESS.bAddress.Zip)
                             lblFax.Text = Trim(sdoADDRESS.bAddress.Fax)
-                            lblEmail.Text = Trim(bxsiaddrext.emailaddr)
+                            lblEmail.Text = If(serr2 = NOTFOUND, "", Trim(bxsiaddrext.emailaddr))
                         End If
 
                         cmbAdd.Visible = True
@@ -339,7 +347,7 @@ cAddrID_Chk_dn:
         End Select
         If xnotecontact.bxnotecontact.addresstype = "BT" Then
             MessBox("This feature was not implemeneted for Address Type of Bill To", 1, "Warning")
-        Else
+        ElseIf srvdScrn <> "" Then
             ' The ID is stored under [VBRDT] with the key named in srvdCls before the screen
             ' starts. CallApplicWait then waits for that screen to finish.
             ApplSetParmValue("[VBRDT]", srvdCls, tmpID)

@@ -112,12 +112,13 @@ Public Class InvoiceTests
 
     <Fact>
     Public Sub WriteOffDrivesTheWriteOffScreenToZeroTheBalanceNotesItAndReloadsTheDocuments()
-        Rows("insert into ardoc (custid, doctype, refnbr, cpnyid, batnbr, docbal, curydocbal, opendoc, rlsed) values ('C003', 'IN', '000398', '0010', '000011', 12.5, 12.5, 1, 1) returning 1")
+        ' 000397, also within the limit, stands before 000398 in the write-off screen's grid.
+        Rows("insert into ardoc (custid, doctype, refnbr, cpnyid, batnbr, docbal, curydocbal, opendoc, rlsed) values ('C003', 'IN', '000397', '0010', '000011', 5, 5, 1, 1), ('C003', 'IN', '000398', '0010', '000011', 12.5, 12.5, 1, 1) returning 1")
         Dim form As XC14400.Form1 = CollectionsTests.OpenCustomer("C003")
         Pick(form, "000398")
         Click(form, "cbWriteOff")
         Assert.Equal("Are you sure you would like to write-off the open balance of $ 12.5 for Invoice #000398 ?", Answer("Yes"))
-        Assert.Equal(New Object() {0.0, 0S}, Rows("select docbal, opendoc from ardoc where refnbr = '000398'")(0))
+        Assert.Equal({({"000397", 5.0}), ({"000398", 0.0})}, Rows("select refnbr, docbal from ardoc where refnbr in ('000397', '000398') order by refnbr"))
         Assert.StartsWith("Writeoff of $ 12.5 created on", CStr(Scalar("select notetext1 from xcollectornotes where custid = 'C003' and refnbr = '000398'")))
         Assert.DoesNotContain("000398", CollectionsTests.Docs(form))
         Close(form)

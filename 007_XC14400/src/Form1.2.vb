@@ -150,14 +150,14 @@ Message_err:
         Do Until bFound Or Not bRowExists
             ' The values of the row being checked are kept so they can be compared after Next.
             bFound = (ctrlDocNbr.Value = strRefNbr)
-            strBatNbr = oWriteOff.Controls("safcombo1").ToString
-            strDocType = oWriteOff.Controls("crefnbr1").ToString
+            strBatNbr = oWriteOff.Controls("safcombo1").Value
+            strDocType = oWriteOff.Controls("crefnbr1").Value
             If Not bFound Then
                 bRowExists = (oWriteOff.Next(strLevel) = sivRecordFound.sivRecordFound)
 
                 ' If the program loops through all the records and gets duplicates back,
                 ' exit with an empty set. 
-                If bRowExists And strBatNbr = oWriteOff.Controls("safcombo1").ToString And strDocType = oWriteOff.Controls("crefnbr1").ToString Then
+                If bRowExists And strBatNbr = oWriteOff.Controls("safcombo1").Value And strDocType = oWriteOff.Controls("crefnbr1").Value Then
                     bRowExists = False
                 End If
             End If

@@ -66,11 +66,6 @@ Namespace Microsoft.Dynamics.SL.ObjectModel
         Public Overridable Function Properties(name As String) As SIVProperty
             Return Props(name)
         End Function
-
-        ''' <summary>The value's text.</summary>
-        Public Overrides Function ToString() As String
-            Return CStr(If(Value, ""))
-        End Function
     End Class
 
     Public Class SIVProperty

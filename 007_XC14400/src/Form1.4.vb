@@ -55,9 +55,13 @@ Partial Friend Class Form1
 		
 		fioWord.Visible = True
 		If bWordNowStarted Then
-			' Only the template file name is passed here, so Word locates it itself; the Dir
-			' check above looked for it under strWorkGroup.
-			fioWord.documents.Add(Template:="GARROBEX Dunning Letter.dot", NewTemplate:=False, DocumentType:=0)
+			' The template is opened from strWorkGroup, where the Dir check above found it.
+			Err.Clear()
+			fioWord.documents.Add(Template:=Trim(strWorkGroup) & "\GARROBEX Dunning Letter.dot", NewTemplate:=False, DocumentType:=0)
+			If Err.Number <> 0 Then
+				MessBox("The file GARROBEX Dunning Letter.DOT in " & Trim(strWorkGroup) & " could not be opened in Word.", MB_OK + MB_ICONEXCLAMATION, "System Message")
+				Exit Sub
+			End If
 			' A "~" splits the stored name and the two parts are swapped, so "Smith~John"
 			' becomes "John Smith". A leading "~" is just dropped, so "~Acme" becomes "Acme".
 			intCustPos = InStr(bUnboundContact.Name, "~")
@@ -99,6 +103,11 @@ Partial Friend Class Form1
 			
 			' Releases only this reference; Word stays open with the letter for the user.
 			fioWord = Nothing
+			
+			If Err.Number <> 0 Then
+				MessBox("The Dunning Letter could not be completed: " & Err.Description, MB_OK + MB_ICONEXCLAMATION, "System Message")
+				Exit Sub
+			End If
 			
 			'       COMPLETE THE NOTE TABLE.
 			

@@ -121,6 +121,7 @@ Public Class NoteTests
     Public Sub DeleteNoteDeletesTheCurrentNoteOfTheCustomerOnlyAndWantsANoteSelected()
         GiveActions("C003", {"602", "To be deleted.", "Call", 20250101, "SYSADMIN"})
         GiveActions("C004", {"602", "Another customer's.", "Call", 20250101, "SYSADMIN"})
+        Rows("insert into xcollectornotes (custid, notelinenbr, refnbr, notetext1, status) values ('C003', '611', '000350', 'Wiring invoice disputed.', 'O'), ('C003', '612', '', 'Called the office.', 'O') returning 1")
         Dim form As XC14400.Form1 = CollectionsTests.OpenCustomer("C003")
         PickNote(form, "602")
         Click(form, "cmdDelNote")
@@ -128,6 +129,13 @@ Public Class NoteTests
         Assert.DoesNotContain("602", CollectionsTests.Column(form, "Spread2", "cNoteLineNbr_1"))
         Click(form, "cmdDelNote")
         Assert.Equal("Please select a note to delete.", Answer("OK"))
+        ' A note went to, then a document with a note of its own: the note shown is the one deleted.
+        PickNote(form, "612")
+        Run(Sub() form.SSTab1.SelectedIndex = 0)
+        Line(form, "Spread1", Array.IndexOf(CollectionsTests.Docs(form), "000350"))
+        Assert.Equal("Wiring invoice disputed.", Value(form, "txtCurrentNote2"))
+        Click(form, "cmdDelNote")
+        Assert.Equal({"612"}, Rows("select notelinenbr from xcollectornotes where notelinenbr in ('611', '612')").Select(Function(r) r(0)))
         Close(form)
     End Sub
 

@@ -147,10 +147,12 @@ Partial Friend Class Form1
         ' invoice's text.
         If (serr1 = 9) Then
             txtCurrentNote2.Text = ""
+            lblLineNbr.Text = ""
         Else
             ' The eight note fields are joined with no separator, so the text reads exactly as
             ' stored.
             txtCurrentNote2.Text = bxcollectornotes3.notetext1 & bxcollectornotes3.notetext2 & bxcollectornotes3.notetext3 & bxcollectornotes3.notetext4 & bxcollectornotes3.notetext5 & bxcollectornotes3.notetext6 & bxcollectornotes3.notetext7 & bxcollectornotes3.notetext8
+            lblLineNbr.Text = bxcollectornotes3.notelinenbr
         End If
 
     End Sub

@@ -83,7 +83,7 @@ Partial Friend Class Form1
                     ' OM invoices with no shipper are dropped from the list, so they are neither
                     ' printed nor noted.
                     If serr2 = 9 Then
-                        MDelete(InvcList, Row)
+                        serr1 = MDelete(InvcList, Row)
                     Else
                         bInvoiceList.ShipperID = bSOShipHeader.ShipperID 'one Shipper ID per Refnbr
                         MUpdate(InvcList)
@@ -208,7 +208,9 @@ Partial Friend Class Form1
                         ' 120 characters gives position 121.
                         Dim BodyLen As String = objMessage.Body.Length
                         Dim colAtt As Object = objMessage.Attachments
-                        colAtt.Add(Path & strFileName, , BodyLen + 1, strFileName)
+                        If System.IO.File.Exists(Path & strFileName) Then
+                            colAtt.Add(Path & strFileName, , BodyLen + 1, strFileName)
+                        End If
                         If ToEmail = True Then
                             If System.IO.File.Exists(Path & strFileName) Then
                                 ' The temporary PDF is deleted right after it is attached.

@@ -141,11 +141,20 @@ Err_GetEmailBody:
 					' the document.
 					VBTools.MessBox("No bookmarks have been found (XTEMPLD) for this document. Continue Printing?", 4 + 48, "Template Error")
 					Dim vChoice As Integer = VBTools.MessResponse()
-					If vChoice = 7 Then Exit Sub
+					If vChoice = 7 Then
+						If bWordAlreadyOpen Then oWdApp.Quit()
+						Exit Sub
+					End If
 				End If
 
 				'open document from template
+				Err.Clear()
 				oWdApp.documents.Add(Template:=sTemplate, NewTemplate:=False, DocumentType:=0)
+				If Err.Number <> 0 Then
+					MsgBox(Err.Description, MsgBoxStyle.Exclamation, "Error")
+					If bWordAlreadyOpen Then oWdApp.Quit()
+					Exit Sub
+				End If
 				Dim oChildRange As Microsoft.Office.Interop.Word.Range
 				Dim sStr As String
 
@@ -208,6 +217,7 @@ Err_GetEmailBody:
 				oOutApp = CreateObject("Outlook.Application")
 				If oOutApp Is Nothing Then
 					VBTools.MessBox("Problems occurred creating Outlook Application, please check Outlook installation.", 48, "Automation Error")
+					Cursor = System.Windows.Forms.Cursors.Default
 					Exit Sub
 				Else
 					Dim oMapiNs As Object
@@ -230,6 +240,7 @@ Err_GetEmailBody:
 				sTest = Dir(Trim(sTemplate), FileAttribute.Normal)
 				If sTest = "" Then
 					VBTools.MessBox("The file " & SParm(sTemplate) & " was not found.", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "System Message")
+					Cursor = System.Windows.Forms.Cursors.Default
 					Exit Sub
 				End If
 
@@ -249,7 +260,10 @@ Err_GetEmailBody:
 					If serr2 = 9 Then
 						VBTools.MessBox("No bookmarks have been found (XTEMPLD) for this document. Continue EMail?", 4 + 48, "Template Error")
 						Dim vChoice As Integer = VBTools.MessResponse()
-						If vChoice = 7 Then Exit Sub
+						If vChoice = 7 Then
+							Cursor = System.Windows.Forms.Cursors.Default
+							Exit Sub
+						End If
 					End If
 					While serr2 <> 9
 						sDataStr = Trim(bXTEMPLD.DATAFIELD)

@@ -4,6 +4,7 @@ Friend Class frmEditNote
 	Inherits System.Windows.Forms.Form
 
     Protected m_IsInitializing As Boolean = True
+    Private m_NoteLoaded As Boolean = False
     Protected ReadOnly Property IsInitializing() As Boolean
         Get
             IsInitializing = m_IsInitializing
@@ -30,9 +31,16 @@ Friend Class frmEditNote
     End Sub
 
     Private Sub frmEditNote_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
-        ' Activated fires each time the dialog regains focus, so the note is reloaded from Form1
-        ' then, replacing any unsaved typing.
-        txtCurrentNote.Text = Form1.txtCurrentNote2.Text
+        ' Activated fires each time the dialog regains focus, so the note is loaded from Form1
+        ' only on the first activation after the dialog is shown, keeping any unsaved typing.
+        If Not m_NoteLoaded Then
+            txtCurrentNote.Text = Form1.txtCurrentNote2.Text
+            m_NoteLoaded = True
+        End If
+    End Sub
+
+    Private Sub frmEditNote_VisibleChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.VisibleChanged
+        If Not Me.Visible Then m_NoteLoaded = False
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()> Public Sub New()

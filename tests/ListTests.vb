@@ -102,7 +102,7 @@ Public Class ListTests
         Dim form As XC14800.Form1 = OpenList("OLDDEBT")
         Type(form, "cAction_1", "B")
         Assert.Equal("No Criteria Selected", Process(form))
-        Answer("OK")
+        Assert.Null(OpenMessage())
         Type(form, "cOverChk", "1")
         Type(form, "cOver", "100")
         Type(form, "cStatus", "Inactive")

@@ -159,6 +159,7 @@ Partial Friend Class Form1
 
                         Else
                             VBTools.MessBox("No Criteria Selected", 0, "Dunning Letter List")
+                            Exit Sub
                         End If
 
                     ' Passes "%" where action R passes a single customer ID.
@@ -436,8 +437,7 @@ olErr:
     ''' <summary>
     ''' Each line is appended after vbNewLine, so the body always starts with an empty line. For
     ''' example, lines "Dear ~NAME~" and "Please pay" give vbNewLine &amp; "Dear ~NAME~" &amp;
-    ''' vbNewLine &amp; "Please pay". On a read error, the text read so far comes back with the
-    ''' error description appended, and the caller sends it as is.
+    ''' vbNewLine &amp; "Please pay". On a read error, the error is raised to the caller.
     ''' </summary>
     Private Function GetEmailBody(ByRef sPath As String) As String
         Dim sLine As String
@@ -457,6 +457,7 @@ olErr:
 ReadError:
         FileClose()
         GetEmailBody = GetEmailBody & " Error Processing Template " & Err.Description
+        Err.Raise(Err.Number, , Err.Description)
     End Function
 
     ''' <summary>
@@ -524,14 +525,16 @@ ReadError:
                         ' error 429 or Nothing then starts a new instance. msWord records that
                         ' this code started Word, and Word is quit after the loop only in that
                         ' case. This handler stays in force until BookmarkError is installed, so a
-                        ' failure in documents.Add is skipped silently.
+                        ' failure in documents.Add is checked right after the call.
                         On Error Resume Next
-                        docApp = GetObject(, "Word.Application")
-                        If Err.Number = 429 Or docApp Is Nothing Then
-                            docApp = CreateObject("word.application")
-                            msWord = True
-                        Else
-                            msWord = False
+                        If docApp Is Nothing Then
+                            docApp = GetObject(, "Word.Application")
+                            If Err.Number = 429 Or docApp Is Nothing Then
+                                docApp = CreateObject("word.application")
+                                msWord = True
+                            Else
+                                msWord = False
+                            End If
                         End If
 
                         'let's find all the bookmarks in the document based on the XTEMPLD table so we
@@ -540,12 +543,19 @@ ReadError:
                         If VBTools.serr2 = 9 Then
                             VBTools.MessBox("No bookmarks have been found (XTEMPLD) for this document. Continue Printing?", 52, "Template Error")
                             If VBTools.MessResponse() = 7 Then
+                                If msWord Then docApp.Quit()
                                 Exit Sub
                             End If
                         End If
                         ' Each customer gets a new document built from TmplPath. NewTemplate False
                         ' makes it a document, not a template.
+                        Err.Clear()
                         docApp.documents.Add(Template:=TmplPath, NewTemplate:=False, DocumentType:=0)
+                        If Err.Number <> 0 Then
+                            MsgBox(Err.Description, MsgBoxStyle.Exclamation, "Error")
+                            If msWord Then docApp.Quit()
+                            Exit Sub
+                        End If
                         ' From here on, errors jump to BookmarkError, which reports and resumes at
                         ' the next statement. A missing bookmark therefore skips one field and
                         ' printing goes on. Error 5941 is reported as a missing bookmark.
@@ -1102,6 +1112,7 @@ BookmarkError:
         Dim StmtAttachmentSuccessCount As Int16 = 0
         Dim ErrMsg As String = String.Empty
         Dim AttachStmtFlag As Boolean = False
+        Dim MailFailed As Boolean = False
 
         EmailSentCnt = 0
         NoEmailCnt = 0
@@ -1126,6 +1137,7 @@ BookmarkError:
             olApp = CreateObject("Outlook.Application")
             If olApp Is Nothing Then
                 VBTools.MessBox("Problems occurred creating Outlook Application, please check Outlook installation.", 48, "Automation Error")
+                Me.Cursor = Cursors.Default
                 Exit Sub
             End If
             'wait for start up
@@ -1142,11 +1154,13 @@ BookmarkError:
             sPath = Trim(ModuleXTEMPLDH.bXTEMPL.TEMPLPATH)
             If Trim(sPath) = "" Then
                 VBTools.MessBox("The TemplatePath has not been defined for this template " & VBTools.SParm(Globals_Renamed.bEmailTempl.TEMPLID) & "- no emails sent.", 48, "System Message")
+                Me.Cursor = Cursors.Default
                 Exit Sub
             Else
                 sFile = Dir(Trim(sPath), Microsoft.VisualBasic.FileAttribute.Normal)
                 If sFile = "" Then
                     VBTools.MessBox("The file " & VBTools.SParm(sPath) & " was not found.", 48, "System Message")
+                    Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
             End If
@@ -1206,6 +1220,7 @@ BookmarkError:
                         End If
 
                         If Trim(EmailAddr) <> "" Then
+                            MailFailed = False
                             oMail = olApp.CreateItem(0) 'mail item
                             With oMail
                                 oRecip = .Recipients.Add(EmailAddr)
@@ -1218,7 +1233,10 @@ BookmarkError:
                                 ' A No answer ends the whole run, not just this customer.
                                 If VBTools.serr2 = 9 Then
                                     VBTools.MessBox("No bookmarks have been found (XTEMPLD) for this document. Continue EMail?", 52, "Template Error")
-                                    If VBTools.MessResponse() = 7 Then Exit Sub
+                                    If VBTools.MessResponse() = 7 Then
+                                        Me.Cursor = Cursors.Default
+                                        Exit Sub
+                                    End If
                                 End If
                                 While VBTools.serr2 <> 9
                                     DataFld = GetDataFieldText(Trim(ModuleXTEMPLDDH.bXTEMPLD.DATAFIELD))
@@ -1243,29 +1261,31 @@ BookmarkError:
                                 End If
 
                                 .Importance = 2 'olImportanceHigh
-                                .Send()
+                                If Not MailFailed Then .Send()
                             End With
 
-                            EmailSentCnt += 1
+                            If Not MailFailed Then
+                                EmailSentCnt += 1
 
-                            oMail = Nothing
-                            ErrMsg = String.Empty
-                            ' The "[Statement Attached]" suffix is added only when a statement was
-                            ' due and the generator reported no error.
-                            If IncludeARStatementFlag And Not StatementGenerator.ErrorFlag And sdoCUSTOMER.bCustomer.PrtStmt = 1 Then
-                                ErrMsg = " [Statement Attached]"
-                            End If
+                                oMail = Nothing
+                                ErrMsg = String.Empty
+                                ' The "[Statement Attached]" suffix is added only when a statement was
+                                ' due and the generator reported no error.
+                                If IncludeARStatementFlag And Not StatementGenerator.ErrorFlag And sdoCUSTOMER.bCustomer.PrtStmt = 1 Then
+                                    ErrMsg = " [Statement Attached]"
+                                End If
 
-                            NewLine = "eMail created on '" & Today & "' to '" & EmailAddr & "' by " & VBTools.bpes.UserId.Trim & ErrMsg
+                                NewLine = "eMail created on '" & Today & "' to '" & EmailAddr & "' by " & VBTools.bpes.UserId.Trim & ErrMsg
 
-                            Call AddNote(NewLine, "", "", "", "N", "eMail created.", VBTools.NULLDATE, "C", "0", "0")
-                            If IncludeARStatementFlag And sdoCUSTOMER.bCustomer.PrtStmt = 1 Then
-                                ' A generator error adds a second note holding LastErrorMsg. The
-                                ' mail has already gone without the attachment.
-                                If StatementGenerator.ErrorFlag Then
-                                    ' log message to customer notes
-                                    ErrMsg = "Error sending statement attachment: '" & Today & "':'" & StatementGenerator.LastErrorMsg & "' by " & VBTools.bpes.UserId
-                                    Call AddNote(ErrMsg, "", "", "", "N", "eMail created.", VBTools.NULLDATE, "C", "0", "0")
+                                Call AddNote(NewLine, "", "", "", "N", "eMail created.", VBTools.NULLDATE, "C", "0", "0")
+                                If IncludeARStatementFlag And sdoCUSTOMER.bCustomer.PrtStmt = 1 Then
+                                    ' A generator error adds a second note holding LastErrorMsg. The
+                                    ' mail has already gone without the attachment.
+                                    If StatementGenerator.ErrorFlag Then
+                                        ' log message to customer notes
+                                        ErrMsg = "Error sending statement attachment: '" & Today & "':'" & StatementGenerator.LastErrorMsg & "' by " & VBTools.bpes.UserId
+                                        Call AddNote(ErrMsg, "", "", "", "N", "eMail created.", VBTools.NULLDATE, "C", "0", "0")
+                                    End If
                                 End If
                             End If
                         Else
@@ -1300,8 +1320,10 @@ BookmarkError:
             End If
 
         End If
+        Me.Cursor = Cursors.Default
         Exit Sub
 olErr:
+        MailFailed = True
         MsgBox(Err.Description, MsgBoxStyle.Exclamation, "Error")
         Resume Next
 

@@ -62,6 +62,17 @@ Public Class ListLetterTests
         Assert.StartsWith("Cole Electric" & vbLf, letters(1))
         Assert.Equal({({"C001", "'REMIND'  Letter generated on '" & Today & "' by SYSADMIN", "C"}), ({"C003", "'REMIND'  Letter generated on '" & Today & "' by SYSADMIN", "C"})},
                      Rows("select custid, notetext1, actionstatus from xcollectornotes where notetext1 like '''REMIND''%' order by custid"))
+        ' A bookmark of the late documents: the customer's released, past-due invoices of the company, oldest first.
+        Empty("print")
+        Dim template As String = IO.Path.GetTempPath() & "LateDocs.txt"
+        IO.File.WriteAllText(template, "{Docs}")
+        Rows("insert into xtempl (templid, templdesc, templtype, templtarget, templpath) values ('LATE', 'Late documents', 'DO', '%', @p0) on conflict do nothing returning 1", template)
+        Rows("insert into xtempld (templid, bookmark, datafield) values ('LATE', 'Docs', 'CLATEDOCS') on conflict do nothing returning 1")
+        Type(form, "cTemplID", "LATE")
+        Click(form, "cmdPrintLetters")
+        Assert.Equal("Invoice:       000103   Due Date: '20260809'    Balance: " & FormatCurrency(300) & "  USD" & vbCrLf &
+                     "Invoice:       000102   Due Date: '20261015'    Balance: " & FormatCurrency(800) & "  USD" & vbCrLf &
+                     "Invoice:       000101   Due Date: '20261201'    Balance: " & FormatCurrency(1200) & "  USD" & vbCrLf, Written("print")(0))
         Close(form)
     End Sub
 

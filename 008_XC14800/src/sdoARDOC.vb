@@ -357,7 +357,7 @@ Module sdoARDOC
         ''' The getter and setter follow the same keyed pattern as CuryTaxTot, using the same Short
         ''' index with an upper bound of 3.
         ''' </summary>
-        <Solomon.Kernel.DataArray(Dimension:=0, UpperBound:=3)> Public Property CuryTxblTot(ByVal index0 As Short) As Double
+        <Solomon.Kernel.DataBinding(PropertyIndex:=34), Solomon.Kernel.DataArray(Dimension:=0, UpperBound:=3)> Public Property CuryTxblTot(ByVal index0 As Short) As Double
                 Get
                         CuryTxblTot = CDbl(GetPropertyValue("CuryTxblTot", index0))
                 End Get

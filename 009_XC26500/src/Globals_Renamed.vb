@@ -55,8 +55,8 @@ Module Globals_Renamed
 	Public Const OFN_SHARENOWARN As Integer = 1
 	Public Const OFN_SHAREWARN As Integer = 0
 
-	Public Const OFS_FILE_OPEN_FLAGS As Boolean = OFN_EXPLORER Or OFN_NODEREFERENCELINKS Or OFN_ALLOWMULTISELECT Or OFN_CREATEPROMPT Or OFN_FILEMUSTEXIST Or OFN_HIDEREADONLY Or OFN_PATHMUSTEXIST
-	Public Const OFS_FILE_SAVE_FLAGS As Boolean = OFN_EXPLORER Or OFN_NODEREFERENCELINKS Or OFN_OVERWRITEPROMPT Or OFN_HIDEREADONLY Or OFN_PATHMUSTEXIST
+	Public Const OFS_FILE_OPEN_FLAGS As Integer = OFN_EXPLORER Or OFN_NODEREFERENCELINKS Or OFN_ALLOWMULTISELECT Or OFN_CREATEPROMPT Or OFN_FILEMUSTEXIST Or OFN_HIDEREADONLY Or OFN_PATHMUSTEXIST
+	Public Const OFS_FILE_SAVE_FLAGS As Integer = OFN_EXPLORER Or OFN_NODEREFERENCELINKS Or OFN_OVERWRITEPROMPT Or OFN_HIDEREADONLY Or OFN_PATHMUSTEXIST
 
 	Public Const WM_INITDIALOG As Short = &H110S
 #End Region
@@ -116,7 +116,7 @@ Module Globals_Renamed
 	''' the structure.
 	''' </summary>
 	Public Declare Function GetSaveFileName Lib "comdlg32" Alias "GetSaveFileNameA" (ByRef pOpenfilename As OPENFILENAME) As Integer
-	Public Declare Function GetOpenFileName Lib "comdlg32" Alias "GetOpenFileNameA" (ByVal pOpenfilename As OPENFILENAME) As Integer
+	Public Declare Function GetOpenFileName Lib "comdlg32" Alias "GetOpenFileNameA" (ByRef pOpenfilename As OPENFILENAME) As Integer
 	''' <summary>
 	''' Returns the length written. If cchBuffer is too small it returns the size needed, and it
 	''' returns zero on failure.

@@ -1276,8 +1276,8 @@ Module Global_Renamed
     ''' Matches the Windows MAX_PATH limit of 260 characters, a size for the file name buffers.
     ''' </summary>
     Public Const OFS_MAXPATHNAME As Integer = 260
-    Public Const OFS_FILE_OPEN_FLAGS As Boolean = True
-    Public Const OFS_FILE_SAVE_FLAGS As Boolean = True
+    Public Const OFS_FILE_OPEN_FLAGS As Integer = OFN_EXPLORER Or OFN_NODEREFERENCELINKS Or OFN_ALLOWMULTISELECT Or OFN_CREATEPROMPT Or OFN_FILEMUSTEXIST Or OFN_HIDEREADONLY Or OFN_PATHMUSTEXIST
+    Public Const OFS_FILE_SAVE_FLAGS As Integer = OFN_EXPLORER Or OFN_NODEREFERENCELINKS Or OFN_OVERWRITEPROMPT Or OFN_HIDEREADONLY Or OFN_PATHMUSTEXIST
     Public Const WM_INITDIALOG As Short = &H110S
     Private Const SW_SHOWNORMAL As Short = 1
 

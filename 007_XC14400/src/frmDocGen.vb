@@ -115,12 +115,12 @@ Err_GetEmailBody:
 			' Under On Error Resume Next, a failing GetObject leaves oWdApp as Nothing, so
 			' Word is then created.
 			oWdApp = GetObject(vbNullString, "Word.Application")
-			Dim bWordAlreadyOpen As Boolean = False
+			Dim bWordStartedHere As Boolean = False
 			If oWdApp Is Nothing Then
 				oWdApp = CreateObject("Word.Application")
 				' Set only when Word was created here. The P and S branches call
 				' oWdApp.Close() only in that case.
-				bWordAlreadyOpen = True
+				bWordStartedHere = True
 			End If
 
 			serr1 = SqlFetch1(CSR_XTEMPL, "select * from xtempl where templid = " & SParm(bUnboundDocGen.DocToGen), bXTEMPL)
@@ -142,7 +142,7 @@ Err_GetEmailBody:
 					VBTools.MessBox("No bookmarks have been found (XTEMPLD) for this document. Continue Printing?", 4 + 48, "Template Error")
 					Dim vChoice As Integer = VBTools.MessResponse()
 					If vChoice = 7 Then
-						If bWordAlreadyOpen Then oWdApp.Quit()
+						If bWordStartedHere Then oWdApp.Quit()
 						Exit Sub
 					End If
 				End If
@@ -152,7 +152,7 @@ Err_GetEmailBody:
 				oWdApp.documents.Add(Template:=sTemplate, NewTemplate:=False, DocumentType:=0)
 				If Err.Number <> 0 Then
 					MsgBox(Err.Description, MsgBoxStyle.Exclamation, "Error")
-					If bWordAlreadyOpen Then oWdApp.Quit()
+					If bWordStartedHere Then oWdApp.Quit()
 					Exit Sub
 				End If
 				Dim oChildRange As Microsoft.Office.Interop.Word.Range
@@ -173,14 +173,14 @@ Err_GetEmailBody:
 					Case "P"
 						oWdApp.printout()
 						oWdApp.activedocument.Close(0)
-						If bWordAlreadyOpen Then
+						If bWordStartedHere Then
 							oWdApp.Close()
 						End If
 					Case "S"
 						oWdApp.printout()
 						oWdApp.activedocument.saveas(FileName:=Trim(bUnboundDocGen.DocSaveAs))
 						oWdApp.activedocument.Close(0)
-						If bWordAlreadyOpen Then
+						If bWordStartedHere Then
 							oWdApp.Close()
 						End If
 					Case "D"

@@ -1108,7 +1108,7 @@ BookmarkError:
         Dim EmailSentCnt As Integer
         Dim NoEmailCnt As Integer
         Dim SQLStr As String
-        Dim StmtAttachmentFailure As Boolean = False
+        Dim StmtAttachmentReady As Boolean = False
         Dim StmtAttachmentSuccessCount As Int16 = 0
         Dim ErrMsg As String = String.Empty
         Dim AttachStmtFlag As Boolean = False
@@ -1216,7 +1216,7 @@ BookmarkError:
                             ' create Statement pdf file
                             StatementGenerator.CreatePDFFile(sdoCUSTOMER.bCustomer.CustId.Trim)
                             ' set a flag to handle applicable messages.
-                            StmtAttachmentFailure = IIf(StatementGenerator.ErrorFlag, False, True)
+                            StmtAttachmentReady = IIf(StatementGenerator.ErrorFlag, False, True)
                         End If
 
                         If Trim(EmailAddr) <> "" Then
@@ -1254,7 +1254,7 @@ BookmarkError:
                                 ' customer's PrtStmt is 1, and the generator succeeded.
                                 ' StmtAttachmentSuccessCount counts these for the summary.
                                 If IncludeARStatementFlag And sdoCUSTOMER.bCustomer.PrtStmt = 1 Then
-                                    If StmtAttachmentFailure Then
+                                    If StmtAttachmentReady Then
                                         .attachments.add(StatementGenerator.stmtPDFExportFileNameAndPath)
                                         StmtAttachmentSuccessCount += 1
                                     End If

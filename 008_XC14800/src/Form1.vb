@@ -1181,7 +1181,7 @@ BookmarkError:
                 VBTools.serr1 = VBTools.SqlFetch1(Globals_Renamed.CSR_CUSTOMER2, SQLStr, sdoCUSTOMER.bCustomer)
                 If VBTools.serr1 <> 9 Then
                     ' set the att sts chk from customer rec PrtStmt value
-                    AttachStmtFlag = IIf(sdoCUSTOMER.bCustomer.PrtStmt = 1, True, False)
+                    AttachStmtFlag = (sdoCUSTOMER.bCustomer.PrtStmt = 1)
 
                     ' Customers this check rejects are skipped silently: no mail, no note, and no
                     ' entry in the failure list.
@@ -1216,7 +1216,7 @@ BookmarkError:
                             ' create Statement pdf file
                             StatementGenerator.CreatePDFFile(sdoCUSTOMER.bCustomer.CustId.Trim)
                             ' set a flag to handle applicable messages.
-                            StmtAttachmentReady = IIf(StatementGenerator.ErrorFlag, False, True)
+                            StmtAttachmentReady = Not StatementGenerator.ErrorFlag
                         End If
 
                         If Trim(EmailAddr) <> "" Then

@@ -197,27 +197,19 @@ cAddrID_Chk_dn:
         With cContactID
             serr1 = PVChkFetch1(cContactID, CSR_XNOTECONTACT, ChkStrg, bxnotecontact)
 
-            ' An unknown contact ID is accepted as a new record. Only the labels need clearing
-            ' here, because they are not bound to the buffer.
+            ' The labels are not bound to the buffer, so they are cleared here. An unknown contact
+            ' ID is accepted as a new record; an existing one rebuilds them below.
+            lblSalut.Text = ""
+            lblAddr1.Text = ""
+            lblAddr2.Text = ""
+            lblCity.Text = ""
+            lblState.Text = ""
+            lblZip.Text = ""
+            lblFax.Text = ""
+            lblEmail.Text = ""
             If serr1 = NOTFOUND Then
                 RetVal = 0
-                lblSalut.Text = ""
-                lblAddr1.Text = ""
-                lblAddr2.Text = ""
-                lblCity.Text = ""
-                lblState.Text = ""
-                lblZip.Text = ""
-                lblFax.Text = ""
-                lblEmail.Text = ""
             Else
-                lblSalut.Text = ""
-                lblAddr1.Text = ""
-                lblAddr2.Text = ""
-                lblCity.Text = ""
-                lblState.Text = ""
-                lblZip.Text = ""
-                lblFax.Text = ""
-                lblEmail.Text = ""
                 ' Loading an existing contact does not fire cAddressType_Chk. The lookup, the
                 ' enabled state and the button are therefore set again here from the stored type.
                 ' Name, attention and phone keep their stored values, and only the labels are

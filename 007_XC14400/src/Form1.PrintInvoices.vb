@@ -208,11 +208,9 @@ Partial Friend Class Form1
                         ' 120 characters gives position 121.
                         Dim BodyLen As String = objMessage.Body.Length
                         Dim colAtt As Object = objMessage.Attachments
-                        If System.IO.File.Exists(Path & strFileName) Then
-                            colAtt.Add(Path & strFileName, , BodyLen + 1, strFileName)
-                        End If
                         If ToEmail = True Then
                             If System.IO.File.Exists(Path & strFileName) Then
+                                colAtt.Add(Path & strFileName, , BodyLen + 1, strFileName)
                                 ' The temporary PDF is deleted right after it is attached.
                                 System.IO.File.Delete(Path & strFileName)
                             End If

@@ -28,12 +28,13 @@ namespace XC14700
 		
 		private static global::System.Collections.ArrayList __ENCList = new global::System.Collections.ArrayList();
 		protected bool m_IsInitializing;
+		// Set by the form that opens the dialog: the button that opened it ("TI" or "CERT") and
+		// that form, which holds tipath and certpath.
+		public object tSpecFrm;
+		public object btnName;
 		
 		private void cbOK_Click(object eventSender, System.EventArgs eventArgs)
 		{
-			object tSpecFrm = null;
-			object btnName = null;
-
 			if (Operators.ConditionalCompareObjectEqual(btnName, "TI", false)) {
 				// The selection is joined as folder, backslash and file name, e.g. "C:\Docs" and
 				// "a.pdf" give "C:\Docs\a.pdf". It is compared case-sensitively with the trimmed
@@ -60,6 +61,7 @@ namespace XC14700
 		private void Dir1_Change(object eventSender, System.EventArgs eventArgs)
 		{
 			try {
+				File1.Path = Dir1.Path;
 			} catch (System.Exception ex) {
 				VBTools.MessBox("Error changing directories!", 0, "Path Error");
 			}
@@ -80,9 +82,6 @@ namespace XC14700
 		
 		private void File1_DoubleClick(object eventSender, System.EventArgs eventArgs)
 		{
-			object tSpecFrm = null;
-			object btnName = null;
-
 			if (Operators.ConditionalCompareObjectEqual(btnName, "TI", false)) {
 				if (Operators.CompareString(Dir1.Path + "\\" + File1.FileName, Strings.Trim(Conversions.ToString(NewLateBinding.LateGet(tSpecFrm, null, "tipath", new object[] { }, null, null, null))), false) == 0) {
 					if (VBTools.TestLevelChg(0) == 4) {
